@@ -662,7 +662,7 @@ Partial Class MainForm
         Me.WebBrowser1.ScrollBarsEnabled = False
         Me.WebBrowser1.Size = New System.Drawing.Size(676, 396)
         Me.WebBrowser1.TabIndex = 3
-        Me.WebBrowser1.Url = New System.Uri("http://203.0.113.10:8000", System.UriKind.Absolute)
+        Me.WebBrowser1.Url = New System.Uri(My.Settings.ChatUrl, System.UriKind.Absolute)
         '
         'Button8
         '

@@ -39,6 +39,18 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        ''' <summary>
+        ''' Address of the multiplayer chat room page that MainForm's chat tab shows; it points at
+        ''' this machine unless the application's config file sets another.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8000")> _
+        Public ReadOnly Property ChatUrl() As String
+            Get
+                Return CType(Me("ChatUrl"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

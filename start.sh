@@ -1,0 +1,15 @@
+#!/usr/bin/env bash
+# Builds and starts UUTool30 under Mono; its switches (/team, /edit, /reset) are passed through.
+# It runs in drive/, the folder that stands in for the Windows drive: C:\ is drive/C:, where
+# windows\explorer.exe is the stand-in from stubs/Legacy.
+set -e
+here=$(cd "$(dirname "$0")" && pwd)
+dotnet build "$here/UUTool30.sln" -nologo -v q >/dev/null
+mkdir -p "$here/drive/C:/windows"
+cp "$here/stubs/Legacy/bin/Debug/net48/Legacy.exe" "$here/drive/C:/windows/explorer.exe"
+cd "$here/drive"
+export MONO_IOMAP=all
+if [ -z "$DISPLAY" ]; then
+    exec xvfb-run -a mono "$here/src/bin/Debug/net48/UUTool30.exe" "$@"
+fi
+exec mono "$here/src/bin/Debug/net48/UUTool30.exe" "$@"

@@ -1,0 +1,145 @@
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+Imports Microsoft.Win32
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs a test body on a thread of its own, so it gets new My.Forms default instances, with the
+''' program's registry key cleared and seeded, a made-up install and a working folder that holds
+''' the C: drive stand-in. It answers each modal window the body's path shows with the next of
+''' Answers ("" for the default button) and keeps each message's text in Messages.
+''' </summary>
+Public Class Harness
+    Public Const Key As String = "HKEY_CURRENT_USER\Software\PelvoTor"
+    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "uut-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Inst As String = Root & "/inst/"
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of String)
+    Private WithEvents Clock As New System.Windows.Forms.Timer With {.Interval = 50}
+
+    Public Shared Sub Run(ByVal body As Action(Of Harness), Optional ByVal races As Integer = 12)
+        Dim err As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Dim h As New Harness(races)
+                                Try
+                                    body(h)
+                                Catch ex As Exception
+                                    err = ex
+                                Finally
+                                    h.Finish()
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If err IsNot Nothing Then ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    ''' <summary>An install with the given number of race odf files (six or twelve).</summary>
+    Private Sub New(ByVal races As Integer)
+        Registry.CurrentUser.DeleteSubKeyTree("Software\PelvoTor", False)
+        Dim odfs() As String = "fed,kling,rom,cardassian,borg,vulcan,deltaquadrant,section31,terran,gorn,tholian,xindi".Split(","c)
+        For i = 0 To races - 1
+            Write("odf/other/" & odfs(i) & ".odf", "race = " & odfs(i) & vbCrLf & "instantActionSlot = " & i & vbCrLf)
+        Next
+        Write("odf/ships/F_Galaxy_CJ.odf", "ship")
+        Write("sol/alpha.sol", "m")
+        Write("sol/m01.sol", "m")
+        Write("sol/extra/beta.sol", "m")
+        Write("Readmes/UUMaps.csv", "Map Name,Size,Players,AI Ships,Stations,Nebulas,Lag,Hero,Author,Description,Filename,Date,Image,Ships,CPs,Type" & vbCrLf &
+              "Alpha Map,Large,4,8,2,1,Low,fed_hero.odf,Ann,""First, best map"",alpha.sol,2276,alpha,10,500,Deathmatch" & vbCrLf &
+              "Beta Map,Small,2,4,0,0,Low,,Bob,Quiet map,beta.sol,2400,,6,,Campaign" & vbCrLf)
+        Dim stub As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Legacy.exe")
+        File.Copy(stub, Inst & "Legacy.exe")
+        Directory.CreateDirectory(Root & "/C:/windows")
+        File.Copy(stub, Root & "/C:/windows/explorer.exe")
+        Environment.CurrentDirectory = Root
+        Clock.Start()
+    End Sub
+
+    ''' <summary>Writes a file of the install, making its folders.</summary>
+    Public Sub Write(ByVal name As String, ByVal text As String)
+        Directory.CreateDirectory(Path.GetDirectoryName(Inst & name))
+        File.WriteAllText(Inst & name, text)
+    End Sub
+
+    Public Function Read(ByVal name As String) As String
+        Return File.ReadAllText(Inst & name)
+    End Function
+
+    ''' <summary>The defaults of a first run, the install in both lists and its catalogue.</summary>
+    Public Sub Seed(ParamArray answers() As String)
+        Regpop()
+        Registry.SetValue(Key, "Installs", Inst)
+        Registry.SetValue(Key, "InstallsEditor", Inst)
+        Registry.SetValue(Key, "MDbase", Inst & "Readmes/UUMaps.csv")
+        Messages.Clear()
+        For Each a In answers
+            Me.Answers.Enqueue(a)
+        Next
+    End Sub
+
+    Public Function Reg(ByVal name As String) As String
+        Return CStr(Registry.GetValue(Key, name, Nothing))
+    End Function
+
+    ''' <summary>The lines the stand-in wrote for the launches in a folder.</summary>
+    Public Function Launches(ByVal folder As String) As String
+        Dim log As String = Path.Combine(folder, "launch.log")
+        For i = 1 To 100
+            If File.Exists(log) Then Return File.ReadAllText(log)
+            Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
+    Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal Then
+                Answer(f)
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private Sub Answer(ByVal f As Form)
+        Dim a As String = If(Answers.Count > 0, Answers.Dequeue(), "")
+        Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+        Dim buttons = Descendants(f).OfType(Of Button)().ToList()
+        Dim box = Descendants(f).OfType(Of TextBox)().FirstOrDefault()
+        If text Is Nothing AndAlso box IsNot Nothing AndAlso f.GetType().Name.Contains("Input") Then
+            box.Text = a
+            a = ""
+        End If
+        Dim b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = If(a = "", "OK", a))
+        If b Is Nothing AndAlso a = "" Then b = buttons.FirstOrDefault()
+        If text Is Nothing AndAlso Not f.GetType().Name.Contains("Input") Then
+            f.DialogResult = If(a = "Cancel", DialogResult.Cancel, DialogResult.OK)
+        Else
+            b.PerformClick()
+        End If
+    End Sub
+
+    Private Shared Iterator Function Descendants(ByVal c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each d In Descendants(child)
+                Yield d
+            Next
+        Next
+    End Function
+
+    Private Sub Finish()
+        Clock.Stop()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            Directory.Delete(Root, True)
+        Catch
+        End Try
+    End Sub
+End Class

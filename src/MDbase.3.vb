@@ -292,7 +292,7 @@ Partial Public Class MDbase
         CboxDirG.SelectedIndex = Cboxdir.SelectedIndex
         subdr.Items.Clear()
         subdr.Items.Add("All")
-        subdr.Items.Add("Sol")
+        subdr.Items.Add("sol")
         subdr.Text = "All"
         edlstupdate()
     End Sub

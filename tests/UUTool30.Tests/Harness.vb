@@ -12,6 +12,10 @@ Imports Microsoft.Win32
 ''' </summary>
 Public Class Harness
     Public Const Key As String = "HKEY_CURRENT_USER\Software\PelvoTor"
+    ''' <summary>
+    ''' The tests' folders stay until the run ends (test.sh removes them): Mono's file
+    ''' dialog opens in the folder it last showed and hangs if that is gone.
+    ''' </summary>
     Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "uut-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Inst As String = Root & "/inst/"
     Public ReadOnly Messages As New List(Of String)
@@ -32,7 +36,10 @@ Public Class Harness
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        t.Join()
+        If Not t.Join(TimeSpan.FromSeconds(60)) Then
+            t.Abort()
+            Throw New TimeoutException("The test body did not finish.")
+        End If
         If err IsNot Nothing Then ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
@@ -94,8 +101,20 @@ Public Class Harness
         Return ""
     End Function
 
+    ''' <summary>Brings the control's tab pages to the front, as a user would, then clicks it.</summary>
+    Public Shared Sub Click(ByVal b As Control)
+        Dim c As Control = b
+        While c IsNot Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = c
+            c = c.Parent
+        End While
+        If Environment.GetEnvironmentVariable("UUT_TRACE") = "1" Then Console.WriteLine("click " & b.Name)
+        CObj(b).PerformClick()
+    End Sub
+
     Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Environment.GetEnvironmentVariable("UUT_TRACE") = "1" Then Console.WriteLine("tick " & f.GetType().FullName & " modal=" & f.Modal & " text=" & f.Text)
             If f.Modal Then
                 Answer(f)
                 Exit For
@@ -103,22 +122,33 @@ Public Class Harness
         Next
     End Sub
 
+    ''' <summary>
+    ''' A message box gets the button named by the answer (its first button for ""), an input box
+    ''' the answer as its text, a file dialog the answer as its file name, a folder dialog OK
+    ''' (its SelectedPath set before) unless the answer is "Cancel".
+    ''' </summary>
     Private Sub Answer(ByVal f As Form)
         Dim a As String = If(Answers.Count > 0, Answers.Dequeue(), "")
         Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
         Dim buttons = Descendants(f).OfType(Of Button)().ToList()
-        Dim box = Descendants(f).OfType(Of TextBox)().FirstOrDefault()
-        If text Is Nothing AndAlso box IsNot Nothing AndAlso f.GetType().Name.Contains("Input") Then
-            box.Text = a
-            a = ""
-        End If
-        Dim b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = If(a = "", "OK", a))
-        If b Is Nothing AndAlso a = "" Then b = buttons.FirstOrDefault()
-        If text Is Nothing AndAlso Not f.GetType().Name.Contains("Input") Then
-            f.DialogResult = If(a = "Cancel", DialogResult.Cancel, DialogResult.OK)
-        Else
+        Dim open = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "Open")
+        If text IsNot Nothing Then
+            Dim b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = a)
+            If b Is Nothing Then b = buttons.First()
             b.PerformClick()
+        ElseIf a = "Cancel" Then
+            f.DialogResult = DialogResult.Cancel
+        ElseIf f.GetType().Name <> "DialogForm" Then
+            Descendants(f).OfType(Of TextBox)().First().Text = a
+            buttons.First(Function(x) x.Text.Replace("&", "") = "OK").PerformClick()
+        ElseIf open IsNot Nothing Then
+            For Each c In Descendants(f).OfType(Of ComboBox)().Where(Function(x) x.DropDownStyle = ComboBoxStyle.DropDown)
+                c.Text = a
+            Next
+            open.PerformClick()
+        Else
+            f.DialogResult = DialogResult.OK
         End If
     End Sub
 
@@ -137,9 +167,5 @@ Public Class Harness
             f.Dispose()
         Next
         Environment.CurrentDirectory = Path.GetTempPath()
-        Try
-            Directory.Delete(Root, True)
-        Catch
-        End Try
     End Sub
 End Class

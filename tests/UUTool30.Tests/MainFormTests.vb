@@ -162,16 +162,16 @@ Public Class MainFormTests
         Harness.Run(Sub(h)
                         h.Seed()
                         File.Copy(h.Inst & "Legacy.exe", h.Inst & "Legacy1.exe")
+                        Registry.SetValue(Harness.Key, "Installs", h.Root & "/inst\")
                         Dim m = App.Forms.MainForm
                         m.Show()
                         m.LLegBtn.PerformClick()
                         Assert.Equal(Environment.CurrentDirectory, h.Root)
-                        Dim line = h.Launches(h.Inst)
-                        Assert.Contains(h.Inst & "\Legacy.exe | " & h.Inst.TrimEnd("/"c), line)
+                        Assert.Contains(h.Root & "/inst\\Legacy.exe | " & h.Root & "/inst", h.Launches(h.Inst))
                         File.Delete(h.Inst & "launch.log")
                         m.Leg10c.Checked = True
                         m.LLegBtn.PerformClick()
-                        Assert.Contains(h.Inst & "\Legacy1.exe | ", h.Launches(h.Inst))
+                        Assert.Contains(h.Root & "/inst\\Legacy1.exe | ", h.Launches(h.Inst))
                     End Sub)
     End Sub
 

@@ -423,7 +423,7 @@ Private Sub LoadForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
     ''' <summary>
-    ''' Returns the chat browser to the chat room page, the start address set in the designer.
+    ''' Returns the chat browser to the page set as its start address in the designer.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         WebBrowser1.Navigate(My.Settings.ChatUrl)

@@ -59,8 +59,7 @@ Public Class Harness
               "Beta Map,Small,2,4,0,0,Low,,Bob,Quiet map,beta.sol,2400,,6,,Campaign" & vbCrLf)
         Dim stub As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Legacy.exe")
         File.Copy(stub, Inst & "Legacy.exe")
-        Directory.CreateDirectory(Root & "/C:/windows")
-        File.Copy(stub, Root & "/C:/windows/explorer.exe")
+        Directory.CreateDirectory(Root & "/C:")
         Environment.CurrentDirectory = Root
         Clock.Start()
     End Sub
@@ -76,15 +75,12 @@ Public Class Harness
     End Function
 
     ''' <summary>The defaults of a first run, the install in both lists and its catalogue.</summary>
-    Public Sub Seed(ParamArray answers() As String)
+    Public Sub Seed()
         Regpop()
         Registry.SetValue(Key, "Installs", Inst)
         Registry.SetValue(Key, "InstallsEditor", Inst)
         Registry.SetValue(Key, "MDbase", Inst & "Readmes/UUMaps.csv")
         Messages.Clear()
-        For Each a In answers
-            Me.Answers.Enqueue(a)
-        Next
     End Sub
 
     Public Function Reg(ByVal name As String) As String
@@ -108,13 +104,11 @@ Public Class Harness
             If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = c
             c = c.Parent
         End While
-        If Environment.GetEnvironmentVariable("UUT_TRACE") = "1" Then Console.WriteLine("click " & b.Name)
         CObj(b).PerformClick()
     End Sub
 
     Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Environment.GetEnvironmentVariable("UUT_TRACE") = "1" Then Console.WriteLine("tick " & f.GetType().FullName & " modal=" & f.Modal & " text=" & f.Text)
             If f.Modal Then
                 Answer(f)
                 Exit For

@@ -58,24 +58,32 @@ Public Class RuleTests
                     End Sub)
     End Sub
 
+    Private Shared Function Xdo(ByVal args As String) As String
+        Dim run = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim output = run.StandardOutput.ReadToEnd().Trim()
+        run.WaitForExit()
+        Return output
+    End Function
+
     <Fact>
-    Public Sub TeamEditSwitchesOpenTheEditorAtOnce()
+    Public Sub TeamEditSwitchesOpenTheEditorAtOnceAndItsCloseEndsTheProgram()
         Harness.Run(Sub(h)
                         h.Seed()
                         Registry.CurrentUser.OpenSubKey("Software\PelvoTor", True).Flush()
-                        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UUTool30.exe") & """ /team /edit") With {.UseShellExecute = False}
-                        Dim game = Process.Start(start)
+                        Dim game = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UUTool30.exe") & """ /team /edit") With {.UseShellExecute = False})
                         Try
                             Dim found = ""
                             For i = 1 To 150
-                                Dim search = Process.Start(New ProcessStartInfo("xdotool", "search --name ""UUTools Edit / Generation Form 3.0.1.0x""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                                found = search.StandardOutput.ReadToEnd().Trim()
-                                search.WaitForExit()
+                                found = Xdo("search --name ""UUTools Edit / Generation Form 3.0.1.0x""")
                                 If found <> "" Then Exit For
                                 Threading.Thread.Sleep(200)
                             Next
                             Assert.NotEqual("", found)
                             Assert.False(game.HasExited)
+                            ' The Close button lies at 722 of the form's 770 units across; Mono scales the form.
+                            Dim width = CInt(Xdo("getwindowgeometry --shell " & found).Split(CChar(vbLf)).First(Function(l) l.StartsWith("WIDTH=")).Substring(6))
+                            Xdo("windowraise " & found & " mousemove --window " & found & " " & (width * 722 \ 770) & " 16 click 1")
+                            Assert.True(game.WaitForExit(20000))
                         Finally
                             If Not game.HasExited Then game.Kill()
                         End Try

@@ -4,7 +4,8 @@
 # windows\explorer.exe is the stand-in from stubs/Legacy.
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
-dotnet build "$here/UUTool30.sln" -nologo -v q >/dev/null
+dotnet build "$here/src/UUTool30.vbproj" -nologo -v q >/dev/null
+dotnet build "$here/stubs/Legacy/Legacy.vbproj" -nologo -v q >/dev/null
 mkdir -p "$here/drive/C:/windows"
 cp "$here/stubs/Legacy/bin/Debug/net48/Legacy.exe" "$here/drive/C:/windows/explorer.exe"
 cd "$here/drive"

@@ -337,9 +337,9 @@ Partial Public Class MDbase
             If File.Exists(dbfilen) Then
                 If entrc.Text = "New" Then
                     MsgBox("Adding as New Record")
-                    ' The new row is appended with no line break after it, so the file must
-                    ' already end with one for the row to start on its own line.
-                    My.Computer.FileSystem.WriteAllText(dbfilen, entrmp1, True, ascii)
+                    ' The new row is appended with a line break after it, so the next one
+                    ' starts on its own line.
+                    My.Computer.FileSystem.WriteAllText(dbfilen, entrmp1 & vbCrLf, True, ascii)
                 Else
                     updmentry(entrmp1)
                 End If
@@ -469,6 +469,7 @@ Partial Public Class MDbase
             Dim lop As String = Legbrowfold.SelectedPath & "\"
             ' A folder is accepted only if it holds Legacy.exe and a sol folder.
             If File.Exists(lop & "\Legacy.exe") And Directory.Exists(lop & "\sol") Then
+                legedlst = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "InstallsEditor", "").Split(";"c)
                 ' legedlst grows by one slot to take the new path, which is stored with a trailing
                 ' backslash.
                 ln = legedlst.GetLength(0)
@@ -511,6 +512,7 @@ Partial Public Class MDbase
         Dim ll As String = MsgBox("Are you sure you want to delete the " & vbCrLf & Cboxdir.Text & " ?", MsgBoxStyle.YesNo, "UUTools Remove Install from List")
         ' The Yes answer is MsgBoxResult.Yes, and its value 6 is held as text in ll.
         If ll = "6" Then
+            legedlst = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "InstallsEditor", "").Split(";"c)
             Dim linstls As String = ""
             Dim lcount As Long = 0
             Do Until lcount = legedlst.GetLength(0)

@@ -169,8 +169,8 @@ Partial Public Class MDbase
     End Sub
 
     ''' <summary>
-    ''' Picks a map image and keeps only its base name for EMImage. Everything up to the last "\" is
-    ''' removed, then the last four characters. For example, C:\Game\Campaign\Legacy\map01.dds
+    ''' Picks a map image and keeps only its base name for EMImage. Everything up to the last "\" (or
+    ''' "/") is removed, then the last four characters. For example, C:\Game\Campaign\Legacy\map01.dds
     ''' becomes map01.dds, then map01. A three-letter extension is assumed.
     ''' </summary>
     Private Sub imgbrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imgbrow.Click
@@ -180,7 +180,7 @@ Partial Public Class MDbase
         If result = 1 Then
             Dim LIndSt1, temSt1 As String
             Dim LIndx1 As Integer
-            LIndx1 = OpenFileDialog1.FileName.LastIndexOf("\")
+            LIndx1 = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
             temSt1 = OpenFileDialog1.FileName.Remove(0, LIndx1 + 1)
             LIndx1 = temSt1.LastIndexOf(".")
             LIndSt1 = temSt1.Remove(temSt1.Length - 4, 4)
@@ -199,7 +199,7 @@ Partial Public Class MDbase
         If result = 1 Then
             Dim LIndSt1, temSt1 As String
             Dim LIndx1 As Integer
-            LIndx1 = OpenFileDialog1.FileName.LastIndexOf("\")
+            LIndx1 = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
             temSt1 = OpenFileDialog1.FileName.Remove(0, LIndx1 + 1)
             LIndSt1 = temSt1
             EMHero.Text = LIndSt1
@@ -217,7 +217,7 @@ Partial Public Class MDbase
         If result = 1 Then
             Dim LIndSt1, temSt1 As String
             Dim LIndx1 As Integer
-            LIndx1 = OpenFileDialog1.FileName.LastIndexOf("\")
+            LIndx1 = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
             temSt1 = OpenFileDialog1.FileName.Remove(0, LIndx1 + 1)
             LIndSt1 = temSt1
             XMLFilen.Text = LIndSt1
@@ -367,7 +367,7 @@ Partial Public Class MDbase
 
     ''' <summary>
     ''' Writes UUMaps.csv for the web into the output folder. Each catalogue row is re-quoted as in
-    ''' the repair button and then reduced to selected columns. The first row processed replaces the
+    ''' the repair button and then reduced to selected columns. The first row written replaces the
     ''' file and later rows are appended.
     ''' </summary>
     Private Sub MDGb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MDGb.Click
@@ -424,8 +424,8 @@ Partial Public Class MDbase
                 Else
                     My.Computer.FileSystem.WriteAllText(XMLBox.Text & "UUMaps.csv", uumCEH & vbCrLf, True, ascii)
                 End If
+                I = 1
             End If
-            I = 1
         Next rome
     End Sub
 

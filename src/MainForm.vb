@@ -43,7 +43,8 @@ Public Class MainForm
     Dim ascii As ASCIIEncoding = New System.Text.ASCIIEncoding()
 
     ''' <summary>
-    ''' Returns the display name of the race whose odf holds "instantActionSlot = rnum". It scans
+    ''' Returns the display name of the race whose odf holds "instantActionSlot = rnum", with no
+    ''' further digit after it (so "= 10" is not slot 1). It scans
     ''' every race file from the last index to the first, skipping missing files. When several files
     ''' match, the lowest index wins because it is written last. If no file matches, it returns the
     ''' unset array entry. If the lists are invalid, it returns "NA".
@@ -61,7 +62,7 @@ Public Class MainForm
             While Not rl = -1
                 If System.IO.File.Exists(AvailableInstalls.SelectedItem & "odf\other\" & rodf(rl) & ".odf") Then
                     odftxt = My.Computer.FileSystem.ReadAllText(AvailableInstalls.SelectedItem & "odf\other\" & rodf(rl) & ".odf")
-                    If odftxt.Contains(tempstr & rnum) Then
+                    If RegularExpressions.Regex.IsMatch(odftxt, tempstr & rnum & "(?!\d)") Then
                         origlst(rnum) = racelst(rl)
                     End If
                 End If

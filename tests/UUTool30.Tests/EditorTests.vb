@@ -206,7 +206,13 @@ Public Class EditorTests
                         d.EMSize.Text = "5""x"
                         Harness.Click(d.SavBtn)
                         Assert.Equal("Adding as New Record", h.Messages.Last())
-                        Assert.EndsWith(vbCrLf & """Delta, Map"",5""""x,,,,,,,,,delta.sol,,,,,Coopwave,", h.Read("Readmes/UUMaps.csv"))
+                        Harness.Click(d.Button8)
+                        d.EMName.Text = "Zeta Map"
+                        d.EMType.Text = "Deathmatch"
+                        d.EFilename.Text = "zeta.sol"
+                        Harness.Click(d.SavBtn)
+                        Assert.EndsWith(vbCrLf & """Delta, Map"",5""""x,,,,,,,,,delta.sol,,,,,Coopwave," & vbCrLf &
+                                        "Zeta Map,,,,,,,,,,zeta.sol,,,,,Deathmatch," & vbCrLf, h.Read("Readmes/UUMaps.csv"))
                         d.FltrBox.Text = "Singleplayer"
                         h.Answers.Enqueue("No")
                         Harness.Click(d.Button9)
@@ -228,13 +234,13 @@ Public Class EditorTests
                         d.Show()
                         h.Answers.Enqueue(h.Inst & "Campaign/Legacy/map01.dds")
                         Harness.Click(d.imgbrow)
-                        Assert.EndsWith("map01", d.EMImage.Text)
+                        Assert.Equal("map01", d.EMImage.Text)
                         h.Answers.Enqueue(h.Inst & "odf/ships/F_Galaxy_CJ.odf")
                         Harness.Click(d.herobrow)
-                        Assert.EndsWith("F_Galaxy_CJ.odf", d.EMHero.Text)
+                        Assert.Equal("F_Galaxy_CJ.odf", d.EMHero.Text)
                         h.Answers.Enqueue(h.Inst & "Campaign/Legacy/menu.xml")
                         Harness.Click(d.Button4)
-                        Assert.EndsWith("menu.xml", d.XMLFilen.Text)
+                        Assert.Equal("menu.xml", d.XMLFilen.Text)
                         h.Answers.Enqueue("Cancel")
                         Harness.Click(d.Button4)
                         Assert.Equal("Selection Canceled", h.Messages.Last())
@@ -245,16 +251,19 @@ Public Class EditorTests
     Public Sub InstallsAreAddedAndDeletedInBothBoxesAndChoicesStored()
         Harness.Run(Sub(h)
                         h.Seed()
+                        Registry.SetValue(Harness.Key, "InstallsEditor", "")
                         h.Write("../second/Legacy.exe", "x")
                         h.Write("../second/Legacy1.exe", "x")
                         h.Write("../second/sol/z.sol", "x")
                         Dim d = App.Forms.MDbase
                         d.Show()
-                        d.Legbrowfold.SelectedPath = h.Root & "/second"
-                        Harness.Click(d.addbtn)
-                        Dim second = h.Root & "/second\"
-                        Assert.Equal(h.Inst & ";" & second, h.Reg("InstallsEditor"))
-                        Assert.Equal({h.Inst, second}, Items(d.CboxDirG))
+                        For Each folder In {"/inst", "/second"}
+                            d.Legbrowfold.SelectedPath = h.Root & folder
+                            Harness.Click(d.addbtn)
+                        Next
+                        Dim inst = h.Root & "/inst\", second = h.Root & "/second\"
+                        Assert.Equal(inst & ";" & second, h.Reg("InstallsEditor"))
+                        Assert.Equal({inst, second}, Items(d.CboxDirG))
                         Assert.Equal(1, d.CboxDirG.SelectedIndex)
                         Assert.Equal({"z.sol"}, Items(d.lstfiles))
                         Assert.True(d.levcb.Enabled)
@@ -267,11 +276,18 @@ Public Class EditorTests
                         d.Legbrowfold.SelectedPath = h.Root
                         Harness.Click(d.addbtn)
                         Assert.Equal("Ultimate Universe Mod Not Found in:" & vbCrLf & h.Root & "\", h.Messages.Last())
+                        ' Delete is enabled when the editor opens on a stored list.
+                        d.Close()
+                        d = App.Forms.MDbase
+                        d.Show()
                         h.Answers.Enqueue("Yes")
                         Harness.Click(d.delbtn)
                         Assert.Equal(second, h.Reg("InstallsEditor"))
                         Assert.Equal({second}, Items(d.Cboxdir))
                         Assert.Equal({second}, Items(d.CboxDirG))
+                        h.Answers.Enqueue("Yes")
+                        Harness.Click(d.delbtn)
+                        Assert.Equal("", h.Reg("InstallsEditor"))
                     End Sub)
     End Sub
 
@@ -304,7 +320,7 @@ Public Class EditorTests
                                 "Gone Map,Small,2,4,0,0,Low,,Bob,x,gone.sol,2400,,,,Deathmatch" & vbCrLf &
                                 "Beta Map,Small,2,4,0,0,Low,,Bob,Quiet map,beta.sol,2400,,6,,Campaign" & vbCrLf &
                                 "Duel,Small,2,4,0,0,Low,,1on1,d,duel.sol,2400,,6,,Campaign" & vbCrLf &
-                                "Secret,Small,2,4,0,0,Low,,Cy,s,secret.sol,2400,,6,,Hide" & vbCrLf)
+                                "Aaa Secret,Small,2,4,0,0,Low,,Cy,s,secret.sol,2400,,6,,Hide" & vbCrLf)
                         Dim d = App.Forms.MDbase
                         d.Show()
                         Directory.CreateDirectory(h.Root & "/out")
@@ -324,8 +340,9 @@ Public Class EditorTests
                         Assert.Contains("<Alpha file=""alpha.sol"" date=""2170"" image", File.ReadAllText(h.Root & "/out/menu.xml"))
                         Harness.Click(d.LXmlGb)
                         Dim labels = Xml.Linq.XDocument.Load(h.Root & "/out/LabelMap_EN.xml")
-                        Assert.Equal({"mission_selectbeta.sol=Beta Map", "mission_selectduel.sol=Duel", "mission_selectsecret.sol=Secret"},
+                        Assert.Equal({"mission_selectsecret.sol=Aaa Secret", "mission_selectbeta.sol=Beta Map", "mission_selectduel.sol=Duel"},
                                      labels.Root.Elements("Entry").Select(Function(x) x.Attribute("id").Value & "=" & x.Value))
+                        Harness.Click(d.MDGb)
                         Harness.Click(d.MDGb)
                         Assert.Equal("Alpha Map,Large,4,8,2,1,Low,,Ann,""First, best map"",,2276,,10,,Deathmatch" & vbCrLf &
                                      "Beta Map,Small,2,4,0,0,Low,,Bob,Quiet map,,2400,,6,,Campaign" & vbCrLf &

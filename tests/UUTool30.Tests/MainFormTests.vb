@@ -146,14 +146,15 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub RaceShownIsTheLowestRaceHoldingTheSlot()
+    Public Sub RaceShownIsTheLowestRaceHoldingTheSlotItself()
         Harness.Run(Sub(h)
                         h.Seed()
                         h.Write("odf/other/borg.odf", "instantActionSlot = 0")
-                        h.Write("odf/other/fed.odf", "instantActionSlot = 9")
+                        h.Write("odf/other/fed.odf", "instantActionSlot = 10")
                         h.Write("odf/other/gorn.odf", "instantActionSlot = 0")
                         App.Forms.MainForm.Show()
                         Assert.Equal("Borg", App.Forms.MainForm.Label6.Text)
+                        Assert.Equal("Klingon", App.Forms.MainForm.Race1.SelectedItem)
                     End Sub)
     End Sub
 

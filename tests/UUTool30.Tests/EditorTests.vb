@@ -310,6 +310,25 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub FolderLabelsOpenTheInstallOutputAndMapFoldersInExplorer()
+        Harness.Run(Sub(h)
+                        h.Seed()
+                        Directory.CreateDirectory(h.Root & "/out")
+                        Registry.SetValue(Harness.Key, "gendir", h.Root & "/out\")
+                        Dim d = App.Forms.MDbase
+                        d.Show()
+                        Dim install = h.Inst.TrimEnd("/"c)
+                        For Each opened In {(d.SLPLabG, h.Inst & " | " & install), (d.SGPLbl, h.Root & "/out\ | " & h.Root & "/out"),
+                                            (d.MapDirL, h.Inst & "sol\ | " & install)}
+                            Harness.DoubleClick(opened.Item1)
+                            Assert.Contains("c:\windows\explorer.exe " & opened.Item2 & vbLf, h.Launches(h.Root & "/c:/windows"))
+                            File.Delete(h.Root & "/c:/windows/launch.log")
+                        Next
+                        Assert.Equal(h.Root, Environment.CurrentDirectory)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GenerateWritesShellSettingsLabelMapAndWebCatalogue()
         Harness.Run(Sub(h)
                         h.Seed()

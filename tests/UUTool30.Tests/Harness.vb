@@ -7,7 +7,7 @@ Imports Microsoft.Win32
 ''' <summary>
 ''' Runs a test body on a thread of its own, so it gets new My.Forms default instances, with the
 ''' program's registry key cleared and seeded, a made-up install and a working folder that holds
-''' the C: drive stand-in. It answers each modal window the body's path shows with the next of
+''' the C: drive stand-in and, on PATH, the Explorer stand-in wired as start.sh wires it. It answers each modal window the body's path shows with the next of
 ''' Answers ("" for the default button) and keeps each message's text in Messages.
 ''' </summary>
 Public Class Harness
@@ -21,6 +21,9 @@ Public Class Harness
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Answers As New Queue(Of String)
     Private WithEvents Clock As New System.Windows.Forms.Timer With {.Interval = 50}
+    Private Shared ReadOnly SystemPath As String = Environment.GetEnvironmentVariable("PATH")
+    Private Declare Function chmod Lib "libc" (ByVal path As String, ByVal mode As Integer) As Integer
+    Private Declare Function symlink Lib "libc" (ByVal target As String, ByVal link As String) As Integer
 
     Public Shared Sub Run(ByVal body As Action(Of Harness), Optional ByVal races As Integer = 12)
         Dim err As Exception = Nothing
@@ -60,6 +63,11 @@ Public Class Harness
         Dim stub As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Legacy.exe")
         File.Copy(stub, Inst & "Legacy.exe")
         Directory.CreateDirectory(Root & "/C:")
+        Directory.CreateDirectory(Root & "/c:/windows")
+        File.Copy(stub, Root & "/c:/windows/explorer.exe")
+        chmod(Root & "/c:/windows/explorer.exe", &O755)
+        symlink("c:/windows/explorer.exe", Root & "/c:\windows\explorer.exe")
+        Environment.SetEnvironmentVariable("PATH", Root & ":" & SystemPath)
         Environment.CurrentDirectory = Root
         Clock.Start()
     End Sub
@@ -105,6 +113,11 @@ Public Class Harness
             c = c.Parent
         End While
         CObj(b).PerformClick()
+    End Sub
+
+    ''' <summary>Double-clicks the control, as a user would.</summary>
+    Public Shared Sub DoubleClick(ByVal c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick

@@ -177,6 +177,17 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub DoubleClickingAnInstallOpensItInExplorer()
+        Harness.Run(Sub(h)
+                        h.Seed()
+                        App.Forms.MainForm.Show()
+                        Harness.DoubleClick(App.Forms.MainForm.AvailableInstalls)
+                        Assert.Contains("c:\windows\explorer.exe " & h.Inst & " | " & h.Inst.TrimEnd("/"c) & vbLf, h.Launches(h.Root & "/c:/windows"))
+                        Assert.Equal(h.Root, Environment.CurrentDirectory)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MenusOpenHelpOnTheirPagesAndTheAboutBox()
         Harness.Run(Sub(h)
                         h.Seed()

@@ -7,8 +7,9 @@ Imports Microsoft.Win32
 ''' <summary>
 ''' Runs a test body on a thread of its own, so it gets new My.Forms default instances, with the
 ''' program's registry key cleared and seeded, a made-up install and a working folder that holds
-''' the C: drive stand-in and, on PATH, the Explorer stand-in wired as start.sh wires it. It answers each modal window the body's path shows with the next of
-''' Answers ("" for the default button) and keeps each message's text in Messages.
+''' the C: drive stand-in and, on PATH, the Explorer stand-in wired as start.sh wires it. It
+''' answers each modal window the body's path shows with the next of Answers ("" for the default
+''' button) and keeps each message's text in Messages.
 ''' </summary>
 Public Class Harness
     Public Const Key As String = "HKEY_CURRENT_USER\Software\PelvoTor"

@@ -78,6 +78,7 @@ Module ReuseCode
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
+            config3.Close()
         End If
     End Sub
 
@@ -108,6 +109,7 @@ Module ReuseCode
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
+            config3.Close()
         End If
     End Sub
 
@@ -153,18 +155,22 @@ Module ReuseCode
         If File.Exists(pth & "\Readmes\UUMaps.csv") Then
             Dim config3 As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(pth & "\Readmes\UUMaps.csv")
             Dim currentRow3 As String()
+            Dim rawln As String
             config3.TextFieldType = FieldType.Delimited
             config3.Delimiters = New String() {","}
             Dim lineedit1 As Integer
             Dim mloc As Integer
             While Not config3.EndOfData
                 Try
+                    rawln = config3.PeekChars(Integer.MaxValue)
                     currentRow3 = config3.ReadFields()
                     If currentRow3.Length >= 11 Then
                         If currentRow3(10) = fltr Then
-                            ' The fields are rejoined with commas to rebuild the line's text for
-                            ' the Replace below.
+                            ' The line's text as the file holds it, quotes and spaces kept, is
+                            ' what the Replace below looks for; a row whose fields hold line
+                            ' breaks spans several lines, and its fields are rejoined with commas.
                             data3 = String.Join(",", currentRow3)
+                            If Not data3.Contains(vbLf) Then data3 = rawln
                         End If
                     End If
 
@@ -175,6 +181,7 @@ Module ReuseCode
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
+            config3.Close()
         End If
         If Not data3 = "blank" Then
             Dim Reader As String

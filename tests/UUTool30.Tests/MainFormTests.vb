@@ -203,6 +203,7 @@ Public Class MainFormTests
                                      {hp.mname.Text, hp.msize.Text, hp.mplay.Text, hp.maship.Text, hp.masta.Text, hp.mneb.Text,
                                       hp.mlag.Text, hp.mtype.Text, hp.mauth.Text, hp.EMDate.Text, hp.MDesc.Text, hp.EMNShips.Text})
                         m.UUReadmesToolStripMenuItem1.PerformClick()
+                        File.Open(h.Inst & "Readmes/UUMaps.csv", FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
                         Assert.Equal(1, hp.TabControl1.SelectedIndex)
                         m.UUControlsToolStripMenuItem.PerformClick()
                         Assert.Equal(2, hp.TabControl1.SelectedIndex)

@@ -9,12 +9,15 @@ Public Class RuleTests
                         Registry.SetValue(Harness.Key, "EdSelinst", 3)
                         ireset()
                         Assert.Equal({"", "", "0", "0"}, {h.Reg("Installs"), h.Reg("InstallsEditor"), h.Reg("Selinst"), h.Reg("EdSelinst")})
-                        ReuseCode.mline("Beta Map,New", "beta.sol", h.Inst)
+                        Dim renewed = "Alpha Map,New,,,,,,,,,alpha.sol,,,,,Deathmatch"
+                        ReuseCode.mline(renewed, "alpha.sol", h.Inst)
                         ReuseCode.mline("Gamma Map,Added", "gamma.sol", h.Inst)
                         Dim csv = h.Read("Readmes/UUMaps.csv")
-                        Assert.Contains(vbCrLf & "Beta Map,New" & vbCrLf & "Gamma Map,Added" & vbCrLf, csv)
-                        Assert.DoesNotContain("Quiet map", csv)
+                        Assert.Contains(vbCrLf & renewed & vbCrLf & "Beta Map,", csv)
+                        Assert.EndsWith(vbCrLf & "Gamma Map,Added" & vbCrLf, csv)
+                        Assert.DoesNotContain("best map", csv)
                         Assert.Equal("Adding as New Record", h.Messages.Last())
+                        File.Open(h.Inst & "Readmes/UUMaps.csv", FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
                         Registry.SetValue(Harness.Key, "InstallsEditor", h.Inst)
                         Dim d = App.Forms.MDbase
                         d.Show()

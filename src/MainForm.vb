@@ -221,9 +221,9 @@ Private Sub LoadForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Sorts the race indexes ascending and carries the names along. As a result, the chosen
         ' races take slots 0 to 3 in race-list order, not in combo order.
         Array.Sort(trdb, str2)
-        ' Because the indexes are sorted, any duplicate shows up as two equal entries; two empty
-        ' combos both give -1 and are caught here too.
-        If trdb(0) = trdb(1) Or trdb(0) = trdb(2) Or trdb(0) = trdb(3) Or trdb(1) = trdb(2) Or trdb(1) = trdb(3) Or trdb(2) = trdb(3) Then 'control for instant action duplicates
+        ' Because the indexes are sorted, any duplicate shows up as two equal entries; an empty
+        ' combo gives -1, which sorts first, and is caught here too.
+        If trdb(0) = -1 Or trdb(0) = trdb(1) Or trdb(0) = trdb(2) Or trdb(0) = trdb(3) Or trdb(1) = trdb(2) Or trdb(1) = trdb(3) Or trdb(2) = trdb(3) Then 'control for instant action duplicates
             MsgBox("Duplicate Races Selected. Choose Unique Races for Each Box!")
         Else
             ' Without a seventh race file, the install counts as a six-race install, and only

@@ -107,6 +107,10 @@ Public Class MainFormTests
                         m.Button2.PerformClick()
                         Assert.Equal("Duplicate Races Selected. Choose Unique Races for Each Box!", h.Messages.Last())
                         Assert.Equal("0,4,1,5,6,2,7,3,8,9,10,11", Slots(h))
+                        h.Messages.Clear()
+                        m.Race3.SelectedIndex = -1
+                        m.Button2.PerformClick()
+                        Assert.Equal({"Duplicate Races Selected. Choose Unique Races for Each Box!"}, h.Messages)
                     End Sub)
     End Sub
 
@@ -199,6 +203,7 @@ Public Class MainFormTests
                         Assert.Equal(0, hp.TabControl1.SelectedIndex)
                         Assert.Equal({"Alpha Map", "Beta Map"}, hp.MLBox1.Items.Cast(Of String))
                         hp.MLBox1.SelectedItem = "Alpha Map"
+                        File.Open(h.Inst & "Readmes/UUMaps.csv", FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
                         Assert.Equal({"Alpha Map", "Large", "4", "8", "2", "1", "Low", "Deathmatch", "Ann", "2276", "First, best map", "10"},
                                      {hp.mname.Text, hp.msize.Text, hp.mplay.Text, hp.maship.Text, hp.masta.Text, hp.mneb.Text,
                                       hp.mlag.Text, hp.mtype.Text, hp.mauth.Text, hp.EMDate.Text, hp.MDesc.Text, hp.EMNShips.Text})

@@ -134,14 +134,14 @@ Partial Public Class MDbase
                     ' shorter row shows a message and stops the whole read, so rows after it are
                     ' never listed.
                     If currentRow.GetUpperBound(0) > 14 Then
-                        ' Contains is a substring test on the comma-joined list. With mfil
-                        ' "M1,M2,S1", a type "M1" matches and so does "M". An empty column 15
-                        ' always matches.
-                        If mfil.Contains(currentRow(15)) And Not FltrBox.Text = "Other" Then
+                        ' Column 15 must equal one of the comma-joined list's entries. With mfil
+                        ' "M1,M2,S1", a type "M1" matches, while "M" or an empty column 15 does
+                        ' not.
+                        If mfil.Split(","c).Contains(currentRow(15)) And Not FltrBox.Text = "Other" Then
                             MLBox1.Items.Add(currentRow(0))
                         End If
 
-                        If Not mfil.Contains(currentRow(15)) And FltrBox.Text = "Other" Then
+                        If Not mfil.Split(","c).Contains(currentRow(15)) And FltrBox.Text = "Other" Then
                             MLBox1.Items.Add(currentRow(0))
                             Continue While
                         End If
@@ -156,6 +156,7 @@ Partial Public Class MDbase
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
+            dbs.Close()
         End If
     End Sub
     ''' <summary>
@@ -179,7 +180,7 @@ Partial Public Class MDbase
 
             ' Records are separated by semicolons and fields by backticks. Each record needs at
             ' least 16 fields, because index 15 is read.
-            datasplt1 = mdbdata(dbfilen).Split(";"c)
+            datasplt1 = mdbdata(dbfilen).Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
             For Each datalst As String In datasplt1
                 sparkleft = datalst.Split("`"c)
                 ' Unlike mlst1, the type must equal mfil exactly. The map file must also exist in

@@ -135,6 +135,7 @@ Partial Public Class MDbase
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
+            Aphxx.Close()
             filem = Entriesm
         Else
             MsgBox("Selected Csv file doesn't exist or no change was made to it.")
@@ -176,6 +177,7 @@ Partial Public Class MDbase
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
+            Aphxx.Close()
             filem = Entriesm
         Else
             filem = "0"
@@ -320,14 +322,13 @@ Partial Public Class MDbase
             MsgBox(temparref(temparref.Length - 1))
             backslh = ControlChars.Quote
             backslhrp = ControlChars.Quote & ControlChars.Quote
-            ' CSV escaping doubles every quote and wraps in quotes only the fields that contain a
-            ' comma. `Big, "Red"` becomes `"Big, ""Red"""`, while `5"x` becomes `5""x` with no
-            ' wrapping.
+            ' CSV escaping doubles every quote and wraps in quotes the fields that contain a comma
+            ' or a quote. `Big, "Red"` becomes `"Big, ""Red"""`, and `5"x` becomes `"5""x"`.
             Do Until temparref.GetUpperBound(0) + 1 = entrmp
                 If temparref(entrmp).Contains(backslh) = True Then
                     temparref(entrmp) = temparref(entrmp).Replace(backslh, backslhrp)
                 End If
-                If temparref(entrmp).Contains(",") = True Then
+                If temparref(entrmp).Contains(",") = True Or temparref(entrmp).Contains(backslh) = True Then
                     temparref(entrmp) = backslh + temparref(entrmp) + backslh
                 End If
                 entrmp = entrmp + 1
@@ -377,36 +378,44 @@ Partial Public Class MDbase
             If aentr(entrmp).Contains(backslh) = True Then
                 aentr(entrmp) = aentr(entrmp).Replace(backslh, backslhrp)
             End If
-            If aentr(entrmp).Contains(",") = True Then
+            If aentr(entrmp).Contains(",") = True Or aentr(entrmp).Contains(backslh) = True Then
                 aentr(entrmp) = backslh + aentr(entrmp) + backslh
             End If
             entrmp = entrmp + 1
         Loop
         entrmp = 0
-        ' When the full line isn't found, the search is tried again with the last field dropped.
-        ' If that also fails, a warning is shown but the replace and write still go ahead.
+        ' When the full line isn't found, the search is tried again with the last field dropped;
+        ' when that is found, the rest of its line, the old last field, is taken along. If that
+        ' also fails, a warning is shown but the replace and write still go ahead.
         If dbfl.Contains(String.Join(",", aentr)) = False Then
             ReDim Preserve aentr(aentr.GetUpperBound(0) - 1)
             MsgBox(aentr(aentr.GetUpperBound(0)))
             If dbfl.Contains(String.Join(",", aentr)) = False Then
                 MsgBox("Save Failed: Existing Record is bad in some way." & vbCrLf & "Try the Sort/Repair Button on the Generate Tab." & vbCrLf &
                        "If that fails to fix it you must correct it manually with Notepad or Excel")
+            Else
+                aentr = {dbfl.Substring(dbfl.IndexOf(String.Join(",", aentr))).Split({vbCr, vbLf}, StringSplitOptions.None)(0)}
             End If
         End If
         entrmp1 = String.Join(",", aentr)
         temp1 = dbfl.Replace(entrmp1, maplst)
         ' The old and new line are appended to C:\mdatatext.txt before the database file is
-        ' overwritten.
-        My.Computer.FileSystem.WriteAllText("C:\mdatatext.txt", entrmp1 & vbCrLf, True, ascii)
-        My.Computer.FileSystem.WriteAllText("C:\mdatatext.txt", maplst & vbCrLf, True, ascii)
+        ' overwritten; where the drive refuses the log, the save goes on without it.
+        Try
+            My.Computer.FileSystem.WriteAllText("C:\mdatatext.txt", entrmp1 & vbCrLf, True, ascii)
+            My.Computer.FileSystem.WriteAllText("C:\mdatatext.txt", maplst & vbCrLf, True, ascii)
+        Catch ex As UnauthorizedAccessException
+        Catch ex As IOException
+        End Try
         MsgBox("Updating Record" & vbCrLf & "FROM:" & vbCrLf & entrmp1 & vbCrLf & vbCrLf & "TO:" & vbCrLf & maplst)
         My.Computer.FileSystem.WriteAllText(dbfilen, temp1, False, ascii)
     End Sub
 
     ''' <summary>
     ''' Finds the file row whose first 16 fields equal the displayed record's fields. That row's
-    ''' plainly comma-joined text is replaced with mapdata; if no row matches, mapdata is appended
-    ''' with a line break. The split records are kept in mentryspl.
+    ''' text as the file holds it (a row whose fields hold line breaks: its fields joined with
+    ''' commas) is replaced with mapdata; if no row matches, mapdata is appended with a line
+    ''' break. The split records are kept in mentryspl.
     ''' </summary>
     Sub mline(dbf As String, mapdata As String)
         Dim filem As String = "blank"
@@ -420,19 +429,22 @@ Partial Public Class MDbase
         Dim dboffset, inputmline As Integer
         If IO.File.Exists(dbf) Then
             Dim Aentr() As String
+            Dim rawln As String
             Dim Aphxx As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(dbf)
             Aphxx.TextFieldType = FieldType.Delimited
             Aphxx.Delimiters = New String() {","}
             While Not Aphxx.EndOfData
                 Try
+                    rawln = Aphxx.PeekChars(Integer.MaxValue)
                     Aentr = Aphxx.ReadFields
-                    If Aentr.Length >= 11 Then
+                    If Aentr.Length >= 16 And trys.Length >= 16 Then
                         If Aentr(0) = trys(0) And Aentr(1) = trys(1) And Aentr(2) = trys(2) And Aentr(3) = trys(3) _
                             And Aentr(4) = trys(4) And Aentr(5) = trys(5) And Aentr(6) = trys(6) _
                             And Aentr(7) = trys(7) And Aentr(8) = trys(8) And Aentr(9) = trys(9) _
                             And Aentr(10) = trys(10) And Aentr(11) = trys(11) And Aentr(12) = trys(12) _
                             And Aentr(13) = trys(13) And Aentr(14) = trys(14) And Aentr(15) = trys(15) Then
                             filem = String.Join(",", Aentr)
+                            If Not filem.Contains(vbLf) Then filem = rawln
                         End If
                     End If
                     inputmline = 0 ' successful import
@@ -441,6 +453,7 @@ Partial Public Class MDbase
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
+            Aphxx.Close()
         End If
         If filem <> "blank" Then
             Dim dbfl As String = My.Computer.FileSystem.ReadAllText(dbf)
@@ -541,10 +554,10 @@ Partial Public Class MDbase
         End If
     End Sub
     Private Sub nmapbtn_Click(sender As Object, e As EventArgs) Handles nmapbtn.Click
-        ' Moves forward only while the counter differs from the total. The 1-based counter is
-        ' passed unchanged as the zero-based index, so it addresses the next record: counter "2"
-        ' gives index 2, the third record.
-        If entrc.Text <> entrt.Text Then
+        ' Moves forward only while the counter differs from the total and is not "New". The
+        ' 1-based counter is passed unchanged as the zero-based index, so it addresses the next
+        ' record: counter "2" gives index 2, the third record.
+        If entrc.Text <> "New" And entrc.Text <> entrt.Text Then
             If MapTabs.SelectedTab.Equals(ExistingTab) Then
                 mdisupd(mupdate1(dbfilen), entrc.Text)
             Else

@@ -67,10 +67,10 @@ Partial Public Class MDbase
     ''' Steps back one record from whichever tab is active. Because entrc holds the one-based
     ''' position, entrc - 2 is the zero-based index of the previous record: if entrc is "3", index 1
     ''' is loaded. This is the second record, and mdisupd then sets entrc to "2". On record 1
-    ''' nothing happens.
+    ''' and on a "New" entry nothing happens.
     ''' </summary>
     Private Sub pmapbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pmapbtn.Click
-        If entrc.Text <> 1 Then
+        If entrc.Text <> "New" AndAlso entrc.Text <> 1 Then
             If MapTabs.SelectedTab.Equals(ExistingTab) Then
                 ' mupdate1 feeds the existing-maps tab and meupdate1 the other tab. Both are given
                 ' the catalogue path and must return the same ";"- and "`"-joined format that
@@ -105,6 +105,7 @@ Partial Public Class MDbase
         EMCps.Text = ""
         EMHero.Text = ""
         EFilename.Text = ""
+        EMRace.Text = ""
         If MapTabs.SelectedTab.Equals(ExistingTab) Then
             EMName.Text = MLBox1.SelectedItem
         Else
@@ -287,8 +288,7 @@ Partial Public Class MDbase
         Dim Here As Object
         Const LSplit As Char = ";"c
         Const Misp As Char = "`"c
-        ' Multilist is the comma-joined multiplayer type list saved by MRSavBtn. It is read as one
-        ' plain string, not split into items.
+        ' Multilist is the comma-joined multiplayer type list saved by MRSavBtn.
         Dim AMJd As String = CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Multilist", ""))
         Dim ascii As New System.Text.ASCIIEncoding()
 
@@ -297,18 +297,17 @@ Partial Public Class MDbase
         ' Reads database
         Here = mdbdata(dbfilen)
         ' Splits the database into an array for each line in the Database
-        rom = Here.Split(LSplit)
+        rom = Here.Split({LSplit}, StringSplitOptions.RemoveEmptyEntries)
         'Splits each line of the database into its parts based on the delimiter ` 
         'Skips map types that are in the multiplayer list.
         For Each rome In rom
             uumCE = rome.Split(Misp)
-            ' The test is a substring match on the joined list. With
-            ' "Deathmatch,Coopwave,Conquest", a type of "Coop" is skipped too. So is an empty
-            ' type, because every string contains the empty string.
-            If Not AMJd.Contains(uumCE(15)) Then
-                ' Field 10 becomes the id suffix and field 0 the label. For fields m01 and Alpha
-                ' the line is <Entry id="mission_selectm01">Alpha</Entry>.
-                s = String.Format("    <Entry id=""mission_select{0}"">{1}</Entry>" & vbCrLf, uumCE(10), uumCE(0))
+            ' The type must equal one of the list's entries: with "Deathmatch,Coopwave,Conquest",
+            ' a type of "Coop" or an empty type is kept.
+            If Not AMJd.Split(","c).Contains(uumCE(15)) Then
+                ' Field 10 becomes the id suffix and field 0 the label, both escaped for XML. For
+                ' fields m01 and Alpha the line is <Entry id="mission_selectm01">Alpha</Entry>.
+                s = String.Format("    <Entry id=""mission_select{0}"">{1}</Entry>" & vbCrLf, Security.SecurityElement.Escape(uumCE(10)), Security.SecurityElement.Escape(uumCE(0)))
                 My.Computer.FileSystem.WriteAllText(XMLBox.Text & "LabelMap_EN.xml", s, True, ascii)
             End If
         Next rome
@@ -321,9 +320,8 @@ Partial Public Class MDbase
     ''' is used as the store, so its items hold the parsed rows after the call.
     ''' </summary>
     Function mdbdata(ByVal dbf As String)
-        ' Stays the integer 0 when no rows are collected, and callers receive that 0 as the
-        ' result.
-        Dim rtdata As Object = 0
+        ' Stays an empty string when no rows are collected, which callers split into no rows.
+        Dim rtdata As Object = ""
         If System.IO.File.Exists(dbf) Then
             ' The list is cleared only when the file exists. For a missing file, the rows from the
             ' previous read are returned again.
@@ -350,6 +348,7 @@ Partial Public Class MDbase
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
+            parser.Close()
         End If
         Dim i As Integer
         ' The first item becomes the result and each later item is appended after a ";". Rows A
@@ -386,7 +385,7 @@ Partial Public Class MDbase
         ' Reads database
         Here = mdbdata(dbfilen)
         ' Splits the database into an array on each line in the Database
-        romS = Here.Split(LSplit)
+        romS = Here.Split({LSplit}, StringSplitOptions.RemoveEmptyEntries)
         'Splits each line of the database into its parts based on the delimiter ` 
         For Each rome In romS
             uumCE = rome.Split(Misp)
@@ -492,7 +491,7 @@ Partial Public Class MDbase
         ' Reads database
         Here = mdbdata(dbfilen)
         ' Splits the database into an array on each line in the Database
-        romS = Here.Split(LSplit)
+        romS = Here.Split({LSplit}, StringSplitOptions.RemoveEmptyEntries)
         'Splits each line of the database into its parts based on the delimiter ` 
         If IO.File.Exists(dbfile.Text & "old") Then
             result = MsgBox("Backup file " & dbfile.Text & "old already exist overwrite it?", vbYesNo, "Overwrite Backup .csv Confirm")

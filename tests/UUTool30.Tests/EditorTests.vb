@@ -100,6 +100,10 @@ Public Class EditorTests
                         Assert.Equal("Huge", d.EMSize.Text)
                         Harness.Click(d.pmapbtn)
                         Assert.Equal({"Large", "1"}, {d.EMSize.Text, d.entrc.Text})
+                        Harness.Click(d.Button8)
+                        Harness.Click(d.pmapbtn)
+                        Harness.Click(d.nmapbtn)
+                        Assert.Equal("New", d.entrc.Text)
                         d.FltrBox.Text = "All Valid"
                         d.MLBox1.SelectedIndex = 1
                         Assert.Equal({"Beta Map", "beta.sol", "Campaign", ""}, {d.EMName.Text, d.EFilename.Text, d.EMType.Text, d.EMRace.Text})
@@ -163,11 +167,16 @@ Public Class EditorTests
                         h.Messages.Clear()
                         Harness.Click(d.SavBtn)
                         Dim old = "Alpha Map,Large,4,8,2,1,Low,fed_hero.odf,Ann,""First, best map"",alpha.sol,2276,alpha,10,500,Deathmatch"
-                        Dim now = "Alpha Map,Large,4,8,2,1,Low,fed_hero.odf,Zed """"Z"""",""First, best map"",alpha.sol,2276,alpha,10,500,Deathmatch,Klingon"
+                        Dim now = "Alpha Map,Large,4,8,2,1,Low,fed_hero.odf,""Zed """"Z"""""",""First, best map"",alpha.sol,2276,alpha,10,500,Deathmatch,Klingon"
                         Assert.Equal({"Klingon", "Updating Record" & vbCrLf & "FROM:" & vbCrLf & old & vbCrLf & vbCrLf & "TO:" & vbCrLf & now}, h.Messages)
                         Assert.Contains(vbCrLf & now & vbCrLf, h.Read("Readmes/UUMaps.csv"))
                         Assert.DoesNotContain(old, h.Read("Readmes/UUMaps.csv"))
                         Assert.Equal(old & vbCrLf & now & vbCrLf, File.ReadAllText(h.Root & "/C:/mdatatext.txt"))
+                        ' Saved again with no C: folder to log in: the quoted row is found and replaced.
+                        Directory.Delete(h.Root & "/C:", True)
+                        d.EMSize.Text = "Vast"
+                        Harness.Click(d.SavBtn)
+                        Assert.Contains(vbCrLf & now.Replace("Large", "Vast") & vbCrLf, h.Read("Readmes/UUMaps.csv"))
                     End Sub)
     End Sub
 
@@ -176,14 +185,15 @@ Public Class EditorTests
         Harness.Run(Sub(h)
                         h.Seed()
                         h.Write("Readmes/UUMaps.csv", Head & vbCrLf &
-                                "Alpha Map,Large,4,8,2,1,Low,,Ann,A,alpha.sol,2276,,10,,Deathmatch,""Fed """"x""""""" & vbCrLf &
+                                "Alpha Map,Large,4,8,2,1,Low,,Ann,A,alpha.sol,2276,,10,,Deathmatch,""Fed""" & vbCrLf &
                                 """Beta Map"",Small,2,4,0,0,Low,,Bob,B,beta.sol,2400,,6,,Campaign" & vbCrLf)
                         Dim d = App.Forms.MDbase
                         d.Show()
                         h.Messages.Clear()
                         Harness.Click(d.SavBtn)
                         Assert.Equal("Deathmatch", h.Messages(1))
-                        Assert.StartsWith("Updating Record" & vbCrLf & "FROM:" & vbCrLf & "Alpha Map,Large,4,8,2,1,Low,,Ann,A,alpha.sol,2276,,10,,Deathmatch" & vbCrLf, h.Messages(2))
+                        Assert.StartsWith("Updating Record" & vbCrLf & "FROM:" & vbCrLf & "Alpha Map,Large,4,8,2,1,Low,,Ann,A,alpha.sol,2276,,10,,Deathmatch,""Fed""" & vbCrLf, h.Messages(2))
+                        Assert.Contains(vbCrLf & "Alpha Map,Large,4,8,2,1,Low,,Ann,A,alpha.sol,2276,,10,,Deathmatch,Fed" & vbCrLf, h.Read("Readmes/UUMaps.csv"))
                         d.MLBox1.SelectedIndex = 1
                         Harness.Click(d.SavBtn)
                         Assert.StartsWith("Save Failed: Existing Record is bad in some way.", h.Messages(5))
@@ -211,7 +221,7 @@ Public Class EditorTests
                         d.EMType.Text = "Deathmatch"
                         d.EFilename.Text = "zeta.sol"
                         Harness.Click(d.SavBtn)
-                        Assert.EndsWith(vbCrLf & """Delta, Map"",5""""x,,,,,,,,,delta.sol,,,,,Coopwave," & vbCrLf &
+                        Assert.EndsWith(vbCrLf & """Delta, Map"",""5""""x"",,,,,,,,,delta.sol,,,,,Coopwave," & vbCrLf &
                                         "Zeta Map,,,,,,,,,,zeta.sol,,,,,Deathmatch," & vbCrLf, h.Read("Readmes/UUMaps.csv"))
                         d.FltrBox.Text = "Singleplayer"
                         h.Answers.Enqueue("No")
@@ -368,6 +378,13 @@ Public Class EditorTests
                                      "Gone Map,Small,2,4,0,0,Low,,Bob,x,,2400,,,,Deathmatch" & vbCrLf &
                                      "Nine Lives,Small,2,4,0,0,Low,,Bob,Say """"hi"""" now,,2400,,,,Deathmatch" & vbCrLf,
                                      File.ReadAllText(h.Root & "/out/UUMaps.csv"))
+                        ' A catalogue of its header alone gives files without entries.
+                        h.Write("Readmes/UUMaps.csv", Head & vbCrLf)
+                        For Each b In {d.XmlGg, d.LXmlGb, d.MDGb, d.strpbtn}
+                            Harness.Click(b)
+                        Next
+                        Assert.Empty(Xml.Linq.XDocument.Load(h.Root & "/out/LabelMap_EN.xml").Root.Elements("Entry"))
+                        Assert.Equal("<ShellSettings sequence=""false"" name=""Deathmatch"">" & vbCrLf & "</ShellSettings>", File.ReadAllText(h.Root & "/out/menu.xml"))
                     End Sub)
     End Sub
 

@@ -22,12 +22,12 @@ Public Class RuleTests
                         Dim d = App.Forms.MDbase
                         d.Show()
                         d.MLBox1.SelectedItem = "Alpha Map"
-                        h.Write("Readmes/UUMaps.csv", "Alpha Map,Large,4,8,2,1,Low,fed_hero.odf,Ann,Good map,alpha.sol,2276,alpha,10,500,Deathmatch" & vbCrLf)
+                        h.Write("Readmes/UUMaps.csv", "Alpha Map,Large,4,8,2,1,Low,fed_hero.odf,Ann,""Good, map"",alpha.sol,2276,alpha,10,500,Deathmatch" & vbCrLf)
                         d.mline(h.Inst & "Readmes/UUMaps.csv", "Alpha,Replaced")
                         Assert.Equal("Alpha,Replaced" & vbCrLf, h.Read("Readmes/UUMaps.csv"))
-                        h.Write("other.csv", "x" & vbCrLf)
+                        h.Write("other.csv", "x,1,2,3,4,5,6,7,8,9,x.sol" & vbCrLf)
                         d.mline(h.Inst & "other.csv", "Alpha,Appended")
-                        Assert.Equal("x" & vbCrLf & "Alpha,Appended" & vbCrLf, h.Read("other.csv"))
+                        Assert.Equal("x,1,2,3,4,5,6,7,8,9,x.sol" & vbCrLf & "Alpha,Appended" & vbCrLf, h.Read("other.csv"))
                     End Sub)
     End Sub
 

@@ -5,11 +5,8 @@ Public Class MainForm
     ''' the form and most message boxes.
     ''' </summary>
     Dim utm As String = My.Application.Info.Title + " " + My.Application.Info.Version.ToString + My.Resources.vlet
-    Dim utpath As String = My.Computer.FileSystem.CurrentDirectory + "\"
     Dim objShell = CreateObject("WScript.Shell")
     Dim sfso = CreateObject("Scripting.FileSystemObject")
-    Dim strcmdline As String
-    Dim rcdat() As String
     ''' <summary>
     ''' Race display names, read once from the tool's registry key when the form is created. The
     ''' index of a name here matches the index of its odf file name in rodf.
@@ -26,7 +23,6 @@ Public Class MainForm
     ''' file rewrite.
     ''' </summary>
     Dim rdbg As String
-    Dim rseb As Integer
     ''' <summary>
     ''' Saved install folders from the semicolon-separated "Installs" value. Each entry ends in a
     ''' backslash, because paths are built by appending "odf\other\" directly.

@@ -264,11 +264,11 @@ Partial Public Class MDbase
         If lewcb.Checked = True Then lefs = " -windowed"
         ' The working directory is switched to the install for the launch and restored afterwards.
         ' Shell does not wait for the game, so the restore happens right after the process starts.
-        Dim ldir As String = CurDir()
+        Dim prevdir As String = CurDir()
         If File.Exists(Cboxdir.Text & "\Legacy" & lev & ".exe") Then
             ChDir(Cboxdir.Text)
             Shell(Cboxdir.Text + "\Legacy" & lev & ".exe" + lefs + " /edit """ + EFilename.Text + """")
-            ChDir(ldir)
+            ChDir(prevdir)
         End If
     End Sub
     ''' <summary>
@@ -468,17 +468,16 @@ Partial Public Class MDbase
 
     ''' <summary>
     ''' Adds a game install picked in a folder browser. The browser falls back to C:\Program Files
-    ''' when the remembered path no longer exists. A result of 1 is DialogResult.OK.
+    ''' when the remembered path no longer exists.
     ''' </summary>
     Private Sub addbtn_Click(sender As System.Object, e As System.EventArgs) Handles addbtn.Click
-        Dim tmploc As String = Legbrowfold.SelectedPath
         Dim ln, lo As Long
         Dim lm As String
         If Not Directory.Exists(Legbrowfold.SelectedPath) Then
             Legbrowfold.SelectedPath = "C:\Program Files"
         End If
         Dim result = Legbrowfold.ShowDialog()
-        If result = 1 Then
+        If result = DialogResult.OK Then
             Dim lop As String = Legbrowfold.SelectedPath & "\"
             ' A folder is accepted only if it holds Legacy.exe and a sol folder.
             If File.Exists(lop & "\Legacy.exe") And Directory.Exists(lop & "\sol") Then
@@ -522,9 +521,8 @@ Partial Public Class MDbase
     End Sub
 
     Private Sub delbtn_Click(sender As System.Object, e As System.EventArgs) Handles delbtn.Click
-        Dim ll As String = MsgBox("Are you sure you want to delete the " & vbCrLf & Cboxdir.Text & " ?", MsgBoxStyle.YesNo, "UUTools Remove Install from List")
-        ' The Yes answer is MsgBoxResult.Yes, and its value 6 is held as text in ll.
-        If ll = "6" Then
+        Dim ll As MsgBoxResult = MsgBox("Are you sure you want to delete the " & vbCrLf & Cboxdir.Text & " ?", MsgBoxStyle.YesNo, "UUTools Remove Install from List")
+        If ll = MsgBoxResult.Yes Then
             legedlst = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "InstallsEditor", "").Split(";"c)
             Dim linstls As String = ""
             Dim lcount As Long = 0

@@ -130,13 +130,13 @@ Partial Public Class MDbase
     End Sub
 
     ''' <summary>
-    ''' Picks the filter list file. On OK (DialogResult 1) its path is stored in the registry value
+    ''' Picks the filter list file. On OK its path is stored in the registry value
     ''' fltrmlst, and the text box is updated.
     ''' </summary>
     Private Sub fltrbrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fltrbrow.Click
         OpenFileDialog1.Filter = "Text files (*.txt)|*.txt| All files (*.*)|*.*"
-        Dim result As Integer = OpenFileDialog1.ShowDialog()
-        If result = 1 Then
+        Dim result As DialogResult = OpenFileDialog1.ShowDialog()
+        If result = DialogResult.OK Then
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "fltrmlst", OpenFileDialog1.FileName)
             ' Setting this text raises fltrmlstb_TextChanged, which loads the chosen file into the
             ' editor.
@@ -177,8 +177,8 @@ Partial Public Class MDbase
     Private Sub imgbrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imgbrow.Click
         OpenFileDialog1.Filter = "Image Files (*.dds, *.jpg, *.bmp)|*.dds;*.jpg;*.bmp|All files (*.*)|*.*"
         OpenFileDialog1.InitialDirectory = Cboxdir.Text & "Campaign\Legacy\"
-        Dim result As Integer = OpenFileDialog1.ShowDialog()
-        If result = 1 Then
+        Dim result As DialogResult = OpenFileDialog1.ShowDialog()
+        If result = DialogResult.OK Then
             Dim LIndSt1, temSt1 As String
             Dim LIndx1 As Integer
             LIndx1 = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
@@ -196,8 +196,8 @@ Partial Public Class MDbase
     Private Sub herobrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles herobrow.Click
         OpenFileDialog1.Filter = "ODF Files (*.odf)|*.odf|All files (*.*)|*.*"
         OpenFileDialog1.InitialDirectory = Cboxdir.Text & "odf\ships\"
-        Dim result As Integer = OpenFileDialog1.ShowDialog()
-        If result = 1 Then
+        Dim result As DialogResult = OpenFileDialog1.ShowDialog()
+        If result = DialogResult.OK Then
             Dim LIndSt1, temSt1 As String
             Dim LIndx1 As Integer
             LIndx1 = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
@@ -214,8 +214,8 @@ Partial Public Class MDbase
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         OpenFileDialog1.Filter = "XML Files (*.xml)|*.xml|All files (*.*)|*.*"
         OpenFileDialog1.InitialDirectory = Cboxdir.SelectedItem & "Campaign\Legacy\"
-        Dim result As Integer = OpenFileDialog1.ShowDialog()
-        If result = 1 Then
+        Dim result As DialogResult = OpenFileDialog1.ShowDialog()
+        If result = DialogResult.OK Then
             Dim LIndSt1, temSt1 As String
             Dim LIndx1 As Integer
             LIndx1 = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
@@ -230,11 +230,11 @@ Partial Public Class MDbase
     ''' that file names can be appended directly, and the folder is saved in the registry as gendir.
     ''' </summary>
     Private Sub GenLoc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GenLoc.Click
-        Dim result As Integer
+        Dim result As DialogResult
         Legbrowfold.RootFolder = Environment.SpecialFolder.MyComputer
         Legbrowfold.ShowNewFolderButton = True
         result = Legbrowfold.ShowDialog
-        If result = 1 Then
+        If result = DialogResult.OK Then
             XMLBox.Text = Legbrowfold.SelectedPath & "\"
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "gendir", XMLBox.Text)
         Else
@@ -433,23 +433,23 @@ Partial Public Class MDbase
     ''' call, and Shell does not wait, so the handler returns at once.
     ''' </summary>
     Private Sub SLPLabG_Dblclick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SLPLabG.DoubleClick
-        Dim strdta As String
+        Dim prevdir As String
         If IO.File.Exists("c:\windows\explorer.exe") And System.IO.Directory.Exists(Cboxdir.Text) Then
-            strdta = CurDir()
+            prevdir = CurDir()
             ChDir(Cboxdir.Text)
             Shell("c:\windows\explorer.exe " & Cboxdir.Text, AppWinStyle.MinimizedFocus, False, -1)
-            ChDir(strdta)
+            ChDir(prevdir)
         End If
     End Sub
 
     Private Sub SGPLbl_Dblclick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SGPLbl.DoubleClick
-        Dim strdta As String
+        Dim prevdir As String
         ' Same as above, but for the XML output folder.
         If IO.File.Exists("c:\windows\explorer.exe") And System.IO.Directory.Exists(XMLBox.Text) Then
-            strdta = CurDir()
+            prevdir = CurDir()
             ChDir(XMLBox.Text)
             Shell("c:\windows\explorer.exe " & XMLBox.Text, AppWinStyle.MinimizedFocus, False, -1)
-            ChDir(strdta)
+            ChDir(prevdir)
         End If
     End Sub
 
@@ -648,11 +648,10 @@ Partial Public Class MDbase
         Dim titarr4(MMTBox.Items.Count - 1) As String
         MMTBox.Items.CopyTo(titarr4, 0)
         Dim DefrDo4 = Join(titarr4, ",")
-        ' Shows all four comma-joined lists for confirmation. OK returns 1 and writes them to the
-        ' registry values Racen6, Raceo6, Singilist and Multilist. Cancel leaves the registry
-        ' unchanged.
-        Dim RCsav As String = MsgBox(DefrDo1 & vbCrLf & DefrDo2 & vbCrLf & DefrDo3 & vbCrLf & DefrDo4, vbOKCancel, "UUTools Save Entry")
-        If RCsav = 1 Then
+        ' Shows all four comma-joined lists for confirmation. OK writes them to the registry
+        ' values Racen6, Raceo6, Singilist and Multilist. Cancel leaves the registry unchanged.
+        Dim RCsav As MsgBoxResult = MsgBox(DefrDo1 & vbCrLf & DefrDo2 & vbCrLf & DefrDo3 & vbCrLf & DefrDo4, vbOKCancel, "UUTools Save Entry")
+        If RCsav = MsgBoxResult.Ok Then
             MsgBox("Entries Saved")
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Racen6", DefrDo1)
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Raceo6", DefrDo2)
@@ -684,14 +683,14 @@ Partial Public Class MDbase
     End Sub
     'Opens UU Directory in Explorer
     Private Sub MapDirL_DblClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MapDirL.DoubleClick
-        Dim strdta As String
+        Dim prevdir As String
         If IO.File.Exists("c:\windows\explorer.exe") And System.IO.Directory.Exists(MapDirL.Text) Then
-            strdta = CurDir()
+            prevdir = CurDir()
             ' The working directory is moved to the game folder while MapDirL itself is opened,
             ' and the old directory is restored afterwards.
             ChDir(Cboxdir.Text)
             Shell("c:\windows\explorer.exe " & MapDirL.Text, AppWinStyle.MinimizedFocus, False, -1)
-            ChDir(strdta)
+            ChDir(prevdir)
         End If
     End Sub
     'Legacy Launch
@@ -701,10 +700,10 @@ Partial Public Class MDbase
         ' quotes.
         Dim leve As String = ""
         Dim lewine As String = ""
-        Dim strdta As String
+        Dim prevdir As String
         If levcb.Checked Then leve = "1"
         If lewcb.Checked Then lewine = " -windowed"
-        strdta = CurDir()
+        prevdir = CurDir()
         ' Nothing runs if the chosen executable is missing, and no message is shown. "\Legacy" is
         ' appended to Cboxdir as it stands: C:\Game\ gives C:\Game\\Legacy1.exe.
         If IO.File.Exists(Cboxdir.Text & "\Legacy" & leve & ".exe") Then
@@ -712,7 +711,7 @@ Partial Public Class MDbase
             ' The game is started from its own folder, and Shell does not wait for it. The
             ' previous working directory is restored right after the launch.
             Shell(Cboxdir.Text & "\Legacy" & leve & ".exe" & lewine & " """ & EFilename.Text & """", AppWinStyle.MinimizedFocus, False, -1)
-            ChDir(strdta)
+            ChDir(prevdir)
         End If
     End Sub
 

@@ -292,14 +292,13 @@ Private Sub LoadForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
     ''' default install removes nothing, since that folder is not in leginst.
     ''' </summary>
     Private Sub Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim dmsg As String
+        Dim dmsg As MsgBoxResult
         Dim ttlst As String
         Dim i As Long
 
         dmsg = MsgBox("Are you sure you want to delete the " & vbNewLine & _
                       AvailableInstalls.SelectedItem & " ?", MsgBoxStyle.YesNo, utm & " Remove Install from List")
-        ' MsgBoxResult.Yes has the value 6, and the result is held here as a string.
-        If dmsg = "6" Then
+        If dmsg = MsgBoxResult.Yes Then
             ttlst = ""
             ' Skips every entry equal to the selection, so duplicate copies are all dropped, and
             ' rejoins the rest with semicolons.
@@ -431,13 +430,11 @@ Private Sub LoadForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
     ''' It grows leginst by one, rejoins the list with semicolons and repopulates.
     ''' </summary>
     Private Sub adinbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles adinbtn.Click
-        Dim brsfol As String
         Dim outr As Integer
         Dim ttinst As String
         Dim balbrs As String
         Dim ttr As Long
         Dim tll As Long
-        brsfol = LegBrowFold.SelectedPath
         legedlst = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "InstallsEditor", "").Split(";"c)
         ' A saved dialog path that no longer exists would leave the dialog without a valid start
         ' folder, so the dialog starts in Program Files instead.
@@ -489,13 +486,13 @@ skip:
     ''' </summary>
     Private Sub LLegBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LLegBtn.Click
         Dim lstr As String
-        Dim logday As String
+        Dim prevdir As String
         lstr = ""
         If Leg10c.Checked = True Then lstr = "1"
-        logday = CurDir()
+        prevdir = CurDir()
         ChDir(AvailableInstalls.SelectedItem)
         Shell(AvailableInstalls.SelectedItem & "\Legacy" & lstr & ".exe")
-        ChDir(logday)
+        ChDir(prevdir)
     End Sub
 
     ''' <summary>
@@ -576,13 +573,13 @@ skip:
     ''' </summary>
     Private Sub AvailableInstalls_Doubleclick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvailableInstalls.DoubleClick
         Dim fwin As String
-        Dim lpth As String
+        Dim prevdir As String
         fwin = "c:\windows\explorer.exe"
         If System.IO.File.Exists(fwin) And System.IO.Directory.Exists(AvailableInstalls.SelectedItem) Then
-            lpth = CurDir()
+            prevdir = CurDir()
             ChDir(AvailableInstalls.SelectedItem)
             Shell("c:\windows\explorer.exe " & AvailableInstalls.SelectedItem)
-            ChDir(lpth)
+            ChDir(prevdir)
         End If
     End Sub
 
@@ -591,13 +588,11 @@ skip:
     ''' "InstallsEditor". legedlst is Nothing until adinbtn has loaded it.
     ''' </summary>
     Private Sub addbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim brsfol As String
         Dim outr As Integer
         Dim ttinst As String
         Dim balbrs As String
         Dim ttr As Long
         Dim tll As Long
-        brsfol = LegBrowFold.SelectedPath
         If Not System.IO.Directory.Exists(LegBrowFold.SelectedPath) Then
             LegBrowFold.SelectedPath = "C:\Program Files"
         End If
@@ -632,7 +627,7 @@ skip:
         End If
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditBtn.Click
+    Private Sub EditBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditBtn.Click
         MDbase.Show()
     End Sub
 
@@ -659,15 +654,15 @@ skip:
     Private Sub LSkirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LSkirm.Click
         Dim lstr As String
         Dim lmap As String
-        Dim logday As String
+        Dim prevdir As String
         lstr = ""
         lmap = ""
         If Leg10c.Checked = True Then lstr = "1"
-        logday = CurDir()
+        prevdir = CurDir()
         If System.IO.File.Exists(AvailableInstalls.SelectedItem & "\Legacy" & lstr & ".exe") Then
             ChDir(AvailableInstalls.SelectedItem)
             Shell(AvailableInstalls.SelectedItem & "\Legacy" & lstr & ".exe" & lmap & " " & ChrW(34) & SMap.Text & ChrW(34))
-            ChDir(logday)
+            ChDir(prevdir)
         End If
     End Sub
 

@@ -179,13 +179,11 @@ Partial Public Class MDbase
         OpenFileDialog1.InitialDirectory = Cboxdir.Text & "Campaign\Legacy\"
         Dim result As DialogResult = OpenFileDialog1.ShowDialog()
         If result = DialogResult.OK Then
-            Dim LIndSt1, temSt1 As String
-            Dim LIndx1 As Integer
-            LIndx1 = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
-            temSt1 = OpenFileDialog1.FileName.Remove(0, LIndx1 + 1)
-            LIndx1 = temSt1.LastIndexOf(".")
-            LIndSt1 = temSt1.Remove(temSt1.Length - 4, 4)
-            EMImage.Text = LIndSt1
+            Dim filename As String
+            Dim slash As Integer
+            slash = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
+            filename = OpenFileDialog1.FileName.Remove(0, slash + 1)
+            EMImage.Text = filename.Remove(filename.Length - 4, 4)
         Else : MsgBox("Selection Canceled")
         End If
     End Sub
@@ -198,12 +196,9 @@ Partial Public Class MDbase
         OpenFileDialog1.InitialDirectory = Cboxdir.Text & "odf\ships\"
         Dim result As DialogResult = OpenFileDialog1.ShowDialog()
         If result = DialogResult.OK Then
-            Dim LIndSt1, temSt1 As String
-            Dim LIndx1 As Integer
-            LIndx1 = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
-            temSt1 = OpenFileDialog1.FileName.Remove(0, LIndx1 + 1)
-            LIndSt1 = temSt1
-            EMHero.Text = LIndSt1
+            Dim slash As Integer
+            slash = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
+            EMHero.Text = OpenFileDialog1.FileName.Remove(0, slash + 1)
         Else : MsgBox("Selection Canceled")
         End If
     End Sub
@@ -216,12 +211,9 @@ Partial Public Class MDbase
         OpenFileDialog1.InitialDirectory = Cboxdir.SelectedItem & "Campaign\Legacy\"
         Dim result As DialogResult = OpenFileDialog1.ShowDialog()
         If result = DialogResult.OK Then
-            Dim LIndSt1, temSt1 As String
-            Dim LIndx1 As Integer
-            LIndx1 = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
-            temSt1 = OpenFileDialog1.FileName.Remove(0, LIndx1 + 1)
-            LIndSt1 = temSt1
-            XMLFilen.Text = LIndSt1
+            Dim slash As Integer
+            slash = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
+            XMLFilen.Text = OpenFileDialog1.FileName.Remove(0, slash + 1)
         Else : MsgBox("Selection Canceled")
         End If
     End Sub
@@ -282,35 +274,34 @@ Partial Public Class MDbase
         ' which replaces any existing file, then one entry line per map is appended, then LMapbot.
         ' All writes use ASCII encoding.
         Dim s As String
-        Dim rom() As String
-        Dim uumCE() As String
-        Dim rome As String
-        Dim Here As Object
-        Const LSplit As Char = ";"c
-        Const Misp As Char = "`"c
+        Dim rows() As String
+        Dim fields() As String
+        Dim row As String
+        Dim dbtext As String
+        Const RowSplit As Char = ";"c
+        Const FieldSplit As Char = "`"c
         ' Multilist is the comma-joined multiplayer type list saved by MRSavBtn.
-        Dim AMJd As String = CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Multilist", ""))
-        Dim ascii As New System.Text.ASCIIEncoding()
+        Dim multilist As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Multilist", "")
 
         'Creates the xml file begining
         My.Computer.FileSystem.WriteAllText(XMLBox.Text & "LabelMap_EN.xml", My.Resources.LMaptop, False, ascii)
         ' Reads database
-        Here = mdbdata(dbfilen)
+        dbtext = mdbdata(dbfilen)
         ' Splits the database into an array for each line in the Database
-        rom = Here.Split({LSplit}, StringSplitOptions.RemoveEmptyEntries)
+        rows = dbtext.Split({RowSplit}, StringSplitOptions.RemoveEmptyEntries)
         'Splits each line of the database into its parts based on the delimiter ` 
         'Skips map types that are in the multiplayer list.
-        For Each rome In rom
-            uumCE = rome.Split(Misp)
+        For Each row In rows
+            fields = row.Split(FieldSplit)
             ' The type must equal one of the list's entries: with "Deathmatch,Coopwave,Conquest",
             ' a type of "Coop" or an empty type is kept.
-            If Not AMJd.Split(","c).Contains(uumCE(15)) Then
+            If Not multilist.Split(","c).Contains(fields(15)) Then
                 ' Field 10 becomes the id suffix and field 0 the label, both escaped for XML. For
                 ' fields m01 and Alpha the line is <Entry id="mission_selectm01">Alpha</Entry>.
-                s = String.Format("    <Entry id=""mission_select{0}"">{1}</Entry>" & vbCrLf, Security.SecurityElement.Escape(uumCE(10)), Security.SecurityElement.Escape(uumCE(0)))
+                s = String.Format("    <Entry id=""mission_select{0}"">{1}</Entry>" & vbCrLf, Security.SecurityElement.Escape(fields(10)), Security.SecurityElement.Escape(fields(0)))
                 My.Computer.FileSystem.WriteAllText(XMLBox.Text & "LabelMap_EN.xml", s, True, ascii)
             End If
-        Next rome
+        Next row
         'Writes the xml file end
         My.Computer.FileSystem.WriteAllText(XMLBox.Text & "LabelMap_EN.xml", My.Resources.LMapbot, True, ascii)
     End Sub
@@ -329,17 +320,17 @@ Partial Public Class MDbase
             Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(dbf)
             parser.TextFieldType = FieldType.Delimited
             parser.Delimiters = New String() {","}
-            Dim Here As String()
+            Dim fields As String()
             'Loop through the parser and do things with the fields.
             Dim currentField As Object
             While Not parser.EndOfData
                 Try
                     'Read in the CSV Fields
-                    Here = parser.ReadFields()
-                    For Each currentField In Here
+                    fields = parser.ReadFields()
+                    For Each currentField In fields
                         'skip top line of csv
-                        If Here(0) <> "Map Name" And Not mdbread.Items.Contains(Join(Here, "`")) Then
-                            mdbread.Items.Add(Join(Here, "`"))
+                        If fields(0) <> "Map Name" And Not mdbread.Items.Contains(Join(fields, "`")) Then
+                            mdbread.Items.Add(Join(fields, "`"))
                         End If
                     Next
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
@@ -353,12 +344,12 @@ Partial Public Class MDbase
         Dim i As Integer
         ' The first item becomes the result and each later item is appended after a ";". Rows A
         ' and B give "A;B".
-        For Each Here As Object In mdbread.Items
+        For Each item As Object In mdbread.Items
             If i = 0 Then
-                rtdata = Here
+                rtdata = item
                 i = 1
             Else
-                rtdata = rtdata + ";" + Here
+                rtdata = rtdata + ";" + item
             End If
         Next
         Return rtdata
@@ -370,62 +361,62 @@ Partial Public Class MDbase
     ''' file and later rows are appended.
     ''' </summary>
     Private Sub MDGb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MDGb.Click
-        Dim romS() As String
-        Dim rome As String
-        Dim uumCE() As String
-        Dim uumCEH As String
-        Dim OC As String = """"
-        Dim OCr As String = """"""
+        Dim rows() As String
+        Dim row As String
+        Dim fields() As String
+        Dim csvline As String
+        Dim Quote As String = """"
+        Dim TwoQuotes As String = """"""
         Dim rpe As Integer
         Dim I As Integer
-        Const CR As Char = ","c
-        Const LSplit As Char = ";"c
-        Const Misp As Char = "`"c
-        Dim Here As Object
+        Const Comma As Char = ","c
+        Const RowSplit As Char = ";"c
+        Const FieldSplit As Char = "`"c
+        Dim dbtext As String
         ' Reads database
-        Here = mdbdata(dbfilen)
+        dbtext = mdbdata(dbfilen)
         ' Splits the database into an array on each line in the Database
-        romS = Here.Split({LSplit}, StringSplitOptions.RemoveEmptyEntries)
+        rows = dbtext.Split({RowSplit}, StringSplitOptions.RemoveEmptyEntries)
         'Splits each line of the database into its parts based on the delimiter ` 
-        For Each rome In romS
-            uumCE = rome.Split(Misp)
+        For Each row In rows
+            fields = row.Split(FieldSplit)
             ' Walks every field of the row, and rpe is reset to 0 after each row. A field with an
             ' embedded quote that neither starts nor ends with one gets its quotes doubled: say
             ' "hi" becomes say ""hi"". The quote check runs before the comma check, so a field
             ' holding both is doubled first and then wrapped.
-            Do Until rpe = uumCE.GetUpperBound(0) + 1
+            Do Until rpe = fields.GetUpperBound(0) + 1
                 'If the formating is not correct for a part Fix it
-                If uumCE(rpe).Contains(OC) And Not uumCE(rpe).StartsWith(OC) And Not uumCE(rpe).EndsWith(OC) Then
-                    uumCE(rpe) = uumCE(rpe).Replace(OC, OCr)
+                If fields(rpe).Contains(Quote) And Not fields(rpe).StartsWith(Quote) And Not fields(rpe).EndsWith(Quote) Then
+                    fields(rpe) = fields(rpe).Replace(Quote, TwoQuotes)
                 End If
                 ' A field holding a comma that is not already quoted is wrapped in quotes: a,b
                 ' becomes "a,b".
-                If uumCE(rpe).Contains(CR) And Not uumCE(rpe).StartsWith(OC) And Not uumCE(rpe).EndsWith(OC) Then
-                    uumCE(rpe) = OC & uumCE(rpe) & OC
+                If fields(rpe).Contains(Comma) And Not fields(rpe).StartsWith(Quote) And Not fields(rpe).EndsWith(Quote) Then
+                    fields(rpe) = Quote & fields(rpe) & Quote
                 End If
                 rpe = rpe + 1
             Loop
             rpe = 0
             'This is for some entries that have a return in the description
-            If uumCE(9).Contains(vbLf) And Not uumCE(9).StartsWith(OC) And Not uumCE(9).EndsWith(OC) Then
+            If fields(9).Contains(vbLf) And Not fields(9).StartsWith(Quote) And Not fields(9).EndsWith(Quote) Then
                 ' A description containing a line feed is wrapped in quotes so that it stays one
                 ' CSV field. Doubled line feeds inside it are collapsed to one.
-                uumCE(9) = OC & uumCE(9).Replace(vbLf & vbLf, vbLf) & OC
+                fields(9) = Quote & fields(9).Replace(vbLf & vbLf, vbLf) & Quote
             End If
             ' Columns 7, 10, 12 and 14 are written as empty fields, so the web CSV keeps the
             ' catalogue's column positions without their contents.
-            uumCEH = uumCE(0) & "," & uumCE(1) & "," & uumCE(2) & "," & uumCE(3) & "," & uumCE(4) & "," & uumCE(5) & "," & uumCE(6) & ",," & uumCE(8) & "," & uumCE(9) & ",," & uumCE(11) & ",," & uumCE(13) & ",," & uumCE(15)
+            csvline = fields(0) & "," & fields(1) & "," & fields(2) & "," & fields(3) & "," & fields(4) & "," & fields(5) & "," & fields(6) & ",," & fields(8) & "," & fields(9) & ",," & fields(11) & ",," & fields(13) & ",," & fields(15)
             ' Rows whose field 15 is "Hide" or whose field 8 is "1on1" are left out of the web
             ' CSV.
-            If uumCE(15) <> "Hide" And uumCE(8) <> "1on1" Then
+            If fields(15) <> "Hide" And fields(8) <> "1on1" Then
                 If I <> 1 Then
-                    My.Computer.FileSystem.WriteAllText(XMLBox.Text & "UUMaps.csv", uumCEH & vbCrLf, False, ascii)
+                    My.Computer.FileSystem.WriteAllText(XMLBox.Text & "UUMaps.csv", csvline & vbCrLf, False, ascii)
                 Else
-                    My.Computer.FileSystem.WriteAllText(XMLBox.Text & "UUMaps.csv", uumCEH & vbCrLf, True, ascii)
+                    My.Computer.FileSystem.WriteAllText(XMLBox.Text & "UUMaps.csv", csvline & vbCrLf, True, ascii)
                 End If
                 I = 1
             End If
-        Next rome
+        Next row
     End Sub
 
     ''' <summary>
@@ -474,24 +465,24 @@ Partial Public Class MDbase
     ''' The quoting rules are the same as in MDGb_Click.
     ''' </summary>
     Private Sub strpbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles strpbtn.Click
-        Dim romS() As String
-        Dim rome As String
-        Dim uumCE() As String
-        Dim uumCEH As String
-        Dim OC As String = """"
-        Dim OCr As String = """"""
+        Dim rows() As String
+        Dim row As String
+        Dim fields() As String
+        Dim csvline As String
+        Dim Quote As String = """"
+        Dim TwoQuotes As String = """"""
         Dim rpe As Integer
         Dim I As Integer
-        Const CR As Char = ","c
-        Const LSplit As Char = ";"c
-        Const Misp As Char = "`"c
-        Dim Here As Object
+        Const Comma As Char = ","c
+        Const RowSplit As Char = ";"c
+        Const FieldSplit As Char = "`"c
+        Dim dbtext As String
 
         Dim result As Integer
         ' Reads database
-        Here = mdbdata(dbfilen)
+        dbtext = mdbdata(dbfilen)
         ' Splits the database into an array on each line in the Database
-        romS = Here.Split({LSplit}, StringSplitOptions.RemoveEmptyEntries)
+        rows = dbtext.Split({RowSplit}, StringSplitOptions.RemoveEmptyEntries)
         'Splits each line of the database into its parts based on the delimiter ` 
         If IO.File.Exists(dbfile.Text & "old") Then
             result = MsgBox("Backup file " & dbfile.Text & "old already exist overwrite it?", vbYesNo, "Overwrite Backup .csv Confirm")
@@ -506,36 +497,36 @@ Partial Public Class MDbase
         IO.File.Copy(dbfile.Text, dbfile.Text & "old")
 
 
-        For Each rome In romS
-            uumCE = rome.Split(Misp)
-            Do Until rpe = uumCE.GetUpperBound(0) + 1
+        For Each row In rows
+            fields = row.Split(FieldSplit)
+            Do Until rpe = fields.GetUpperBound(0) + 1
                 'If the formating is not correct for a part Fix it
-                If uumCE(rpe).Contains(OC) And Not uumCE(rpe).StartsWith(OC) And Not uumCE(rpe).EndsWith(OC) Then
-                    uumCE(rpe) = uumCE(rpe).Replace(OC, OCr)
+                If fields(rpe).Contains(Quote) And Not fields(rpe).StartsWith(Quote) And Not fields(rpe).EndsWith(Quote) Then
+                    fields(rpe) = fields(rpe).Replace(Quote, TwoQuotes)
                 End If
-                If uumCE(rpe).Contains(CR) And Not uumCE(rpe).StartsWith(OC) And Not uumCE(rpe).EndsWith(OC) Then
-                    uumCE(rpe) = OC & uumCE(rpe) & OC
+                If fields(rpe).Contains(Comma) And Not fields(rpe).StartsWith(Quote) And Not fields(rpe).EndsWith(Quote) Then
+                    fields(rpe) = Quote & fields(rpe) & Quote
                 End If
                 rpe = rpe + 1
             Loop
             rpe = 0
             'This is for some entries that have a return in the description
-            If uumCE(9).Contains(vbLf) And Not uumCE(9).StartsWith(OC) And Not uumCE(9).EndsWith(OC) Then
-                uumCE(9) = OC & uumCE(9).Replace(vbLf & vbLf, vbLf) & OC
+            If fields(9).Contains(vbLf) And Not fields(9).StartsWith(Quote) And Not fields(9).EndsWith(Quote) Then
+                fields(9) = Quote & fields(9).Replace(vbLf & vbLf, vbLf) & Quote
             End If
             ' Every field of the row is kept, joined by commas. Because mdbdata drops the "Map
             ' Name" header and exact duplicate rows, the rewritten file holds only the unique data
             ' rows.
-            uumCEH = Join(uumCE, ",")
+            csvline = Join(fields, ",")
             ' The first row is written with append False, which truncates the catalogue. Every
             ' later row is appended.
             If I <> 1 Then
-                My.Computer.FileSystem.WriteAllText(dbfile.Text, uumCEH & vbCrLf, False, ascii)
+                My.Computer.FileSystem.WriteAllText(dbfile.Text, csvline & vbCrLf, False, ascii)
             Else
-                My.Computer.FileSystem.WriteAllText(dbfile.Text, uumCEH & vbCrLf, True, ascii)
+                My.Computer.FileSystem.WriteAllText(dbfile.Text, csvline & vbCrLf, True, ascii)
             End If
             I = 1
-        Next rome
+        Next row
     End Sub
 
     ''' <summary>
@@ -564,9 +555,9 @@ Partial Public Class MDbase
     ''' Adds a race display name. An empty or cancelled InputBox returns "" and adds nothing.
     ''' </summary>
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        Dim FrTF As String = InputBox("Enter the New Race's Displayed Name.", "UUTools Input Entry")
-        If FrTF <> "" Then
-            RDNBox.Items.Add(FrTF)
+        Dim entry As String = InputBox("Enter the New Race's Displayed Name.", "UUTools Input Entry")
+        If entry <> "" Then
+            RDNBox.Items.Add(entry)
         End If
     End Sub
     'Removes Entry from the List
@@ -578,9 +569,9 @@ Partial Public Class MDbase
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         ' Adds a race ODF base name. The prompt asks for the name without ".odf", because it is
         ' stored as typed.
-        Dim FrTF As String = InputBox("Enter the New Race's ODF Filename WITHOUT the "".odf"" Example : xindi NOT xindi.odf", "UUTools Input Entry")
-        If FrTF <> "" Then
-            ROFBox.Items.Add(FrTF)
+        Dim entry As String = InputBox("Enter the New Race's ODF Filename WITHOUT the "".odf"" Example : xindi NOT xindi.odf", "UUTools Input Entry")
+        If entry <> "" Then
+            ROFBox.Items.Add(entry)
         End If
     End Sub
     'Removes Entry from the List
@@ -591,9 +582,9 @@ Partial Public Class MDbase
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         ' Adds a singleplayer map type. The prompt states that it must match the value used in the
         ' mission menu XML.
-        Dim FrTF As String = InputBox("Enter the New Singleplayer Map Type.  This Must match the entry to be used in the Mission Menu XML File.", "UUTools Input Entry")
-        If FrTF <> "" Then
-            SMTBox.Items.Add(FrTF)
+        Dim entry As String = InputBox("Enter the New Singleplayer Map Type.  This Must match the entry to be used in the Mission Menu XML File.", "UUTools Input Entry")
+        If entry <> "" Then
+            SMTBox.Items.Add(entry)
         End If
     End Sub
     'Removes Entry from the List
@@ -604,9 +595,9 @@ Partial Public Class MDbase
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         ' Adds a multiplayer map type. This list is saved as Multilist, which LXmlGb_Click uses to
         ' leave maps out of the label XML.
-        Dim FrTF As String = InputBox("Enter the New Multiplayer Map Type.", "UUTools Input Entry")
-        If FrTF <> "" Then
-            MMTBox.Items.Add(FrTF)
+        Dim entry As String = InputBox("Enter the New Multiplayer Map Type.", "UUTools Input Entry")
+        If entry <> "" Then
+            MMTBox.Items.Add(entry)
         End If
     End Sub
     'Removes Entry from the List
@@ -619,18 +610,18 @@ Partial Public Class MDbase
         ' Federation with fed, Klingon with kling, and so on. The lists are cleared before
         ' AddRange, so defaults replace the current entries instead of adding to them. Nothing is
         ' saved until the save button is used.
-        Dim DefMT() As String, DefrM() As String : DefrM = "Federation,Klingon,Romulan,Dominion Alliance,Borg,Vulcan,Delta Quadrant,Section 31,Terran Empire,Gorn,Tholian,Xindi".Split(",")
-        Dim defrMR() As String : defrMR = "fed,kling,rom,cardassian,borg,vulcan,deltaquadrant,section31,terran,gorn,tholian,xindi".Split(",")
-        Dim DefSMTS() As String = "Armada,Battlefest,Campaign,Evolution,Exploration,Historical Battles,One on One,Original Mission,Survival,System Conquest".Split(",")
-        DefMT = "Deathmatch,Coopwave,Conquest".Split(",")
+        Dim DefMulti() As String, DefRaces() As String : DefRaces = "Federation,Klingon,Romulan,Dominion Alliance,Borg,Vulcan,Delta Quadrant,Section 31,Terran Empire,Gorn,Tholian,Xindi".Split(",")
+        Dim DefOdfs() As String : DefOdfs = "fed,kling,rom,cardassian,borg,vulcan,deltaquadrant,section31,terran,gorn,tholian,xindi".Split(",")
+        Dim DefSingle() As String = "Armada,Battlefest,Campaign,Evolution,Exploration,Historical Battles,One on One,Original Mission,Survival,System Conquest".Split(",")
+        DefMulti = "Deathmatch,Coopwave,Conquest".Split(",")
         RDNBox.Items.Clear()
         ROFBox.Items.Clear()
         SMTBox.Items.Clear()
         MMTBox.Items.Clear()
-        RDNBox.Items.AddRange(DefrM)
-        ROFBox.Items.AddRange(defrMR)
-        SMTBox.Items.AddRange(DefSMTS)
-        MMTBox.Items.AddRange(DefMT)
+        RDNBox.Items.AddRange(DefRaces)
+        ROFBox.Items.AddRange(DefOdfs)
+        SMTBox.Items.AddRange(DefSingle)
+        MMTBox.Items.AddRange(DefMulti)
     End Sub
     'writes the current lists after confirmation
     Private Sub MRSavBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MRSavBtn.Click
@@ -638,25 +629,25 @@ Partial Public Class MDbase
         ' empty array, and Join then returns "".
         Dim titarr1(RDNBox.Items.Count - 1) As String
         RDNBox.Items.CopyTo(titarr1, 0)
-        Dim DefrDo1 = Join(titarr1, ",")
+        Dim races = Join(titarr1, ",")
         Dim titarr2(ROFBox.Items.Count - 1) As String
         ROFBox.Items.CopyTo(titarr2, 0)
-        Dim DefrDo2 = Join(titarr2, ",")
+        Dim odfs = Join(titarr2, ",")
         Dim titarr3(SMTBox.Items.Count - 1) As String
         SMTBox.Items.CopyTo(titarr3, 0)
-        Dim DefrDo3 = Join(titarr3, ",")
+        Dim singles = Join(titarr3, ",")
         Dim titarr4(MMTBox.Items.Count - 1) As String
         MMTBox.Items.CopyTo(titarr4, 0)
-        Dim DefrDo4 = Join(titarr4, ",")
+        Dim multis = Join(titarr4, ",")
         ' Shows all four comma-joined lists for confirmation. OK writes them to the registry
         ' values Racen6, Raceo6, Singilist and Multilist. Cancel leaves the registry unchanged.
-        Dim RCsav As MsgBoxResult = MsgBox(DefrDo1 & vbCrLf & DefrDo2 & vbCrLf & DefrDo3 & vbCrLf & DefrDo4, vbOKCancel, "UUTools Save Entry")
-        If RCsav = MsgBoxResult.Ok Then
+        Dim answer As MsgBoxResult = MsgBox(races & vbCrLf & odfs & vbCrLf & singles & vbCrLf & multis, vbOKCancel, "UUTools Save Entry")
+        If answer = MsgBoxResult.Ok Then
             MsgBox("Entries Saved")
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Racen6", DefrDo1)
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Raceo6", DefrDo2)
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Singilist", DefrDo3)
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Multilist", DefrDo4)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Racen6", races)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Raceo6", odfs)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Singilist", singles)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Multilist", multis)
         Else
             MsgBox("User Canceled Entries not updated.")
         End If

@@ -167,74 +167,73 @@ Partial Public Class MDbase
     Private Sub flst1(ByVal dbf As String, ByVal mfil As String)
         If (File.Exists(dbf)) Then
             Dim rdata As String
-            Dim datasplt1, sparkleft As String()
+            Dim datasplt1, fields As String()
             Dim datal1 As String
-            Dim sparkles1 As String
+            Dim closetag As String
             Dim shortname As String
-            Dim Utf8 As New System.Text.ASCIIEncoding()
-            rdata = (String.Format("<ShellSettings sequence=""false"" name=""{0}"">", MType.Text) & vbCrLf)
+            rdata = String.Format("<ShellSettings sequence=""false"" name=""{0}"">", MType.Text) & vbCrLf
             ' Append is False here, so any existing file is replaced before the entries are
             ' appended one by one.
-            My.Computer.FileSystem.WriteAllText((XMLBox.Text + XMLFilen.Text), rdata, False, Utf8)
-            sparkles1 = "</ShellSettings>"
+            My.Computer.FileSystem.WriteAllText(XMLBox.Text + XMLFilen.Text, rdata, False, ascii)
+            closetag = "</ShellSettings>"
 
             ' Records are separated by semicolons and fields by backticks. Each record needs at
             ' least 16 fields, because index 15 is read.
             datasplt1 = mdbdata(dbfilen).Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
             For Each datalst As String In datasplt1
-                sparkleft = datalst.Split("`"c)
+                fields = datalst.Split("`"c)
                 ' Unlike mlst1, the type must equal mfil exactly. The map file must also exist in
                 ' the install's sol folder, and that check uses the name before any spaces are
                 ' stripped.
-                If sparkleft(15) = mfil And File.Exists(Cboxdir.Text & "sol\" & sparkleft(10)) Then
-                    If sparkleft(10).Contains(" ") Then
-                        sparkleft(10) = sparkleft(10).Replace(" ", "")
-                        MsgBox(sparkleft(10) & " Contained a space")
+                If fields(15) = mfil And File.Exists(Cboxdir.Text & "sol\" & fields(10)) Then
+                    If fields(10).Contains(" ") Then
+                        fields(10) = fields(10).Replace(" ", "")
+                        MsgBox(fields(10) & " Contained a space")
                     End If
 
                     ' XML element names cannot start with a digit, so names beginning with 0–9 get
                     ' an "F" prefix. For example, "2abc.xyz" becomes element F2abc.
-                    If sparkleft(10).StartsWith("1") Or sparkleft(10).StartsWith("2") Or sparkleft(10).StartsWith("3") Or sparkleft(10).StartsWith("4") Or sparkleft(10).StartsWith("5") Or sparkleft(10).StartsWith("6") Or sparkleft(10).StartsWith("7") Or sparkleft(10).StartsWith("8") Or sparkleft(10).StartsWith("9") Or sparkleft(10).StartsWith("0") Then
-                        datal1 = String.Format("   <{0} file=""{1}"" date=""", "F" & sparkleft(10).Remove(sparkleft(10).Length - 4, 4), sparkleft(10))
+                    If fields(10).StartsWith("1") Or fields(10).StartsWith("2") Or fields(10).StartsWith("3") Or fields(10).StartsWith("4") Or fields(10).StartsWith("5") Or fields(10).StartsWith("6") Or fields(10).StartsWith("7") Or fields(10).StartsWith("8") Or fields(10).StartsWith("9") Or fields(10).StartsWith("0") Then
+                        datal1 = String.Format("   <{0} file=""{1}"" date=""", "F" & fields(10).Remove(fields(10).Length - 4, 4), fields(10))
                     Else
                         ' The last four characters (the extension) are cut off, so names must be
                         ' at least four characters long. For example, "desert.abc" gives shortname
                         ' "desert", and the element becomes "D" & "esert" = Desert.
-                        shortname = sparkleft(10).Remove(sparkleft(10).Length - 4, 4)
-                        datal1 = String.Format("   <{0} file=""{1}"" date=""", sparkleft(10).ToUpper()(0) & shortname.Remove(0, 1), sparkleft(10))
+                        shortname = fields(10).Remove(fields(10).Length - 4, 4)
+                        datal1 = String.Format("   <{0} file=""{1}"" date=""", fields(10).ToUpper()(0) & shortname.Remove(0, 1), fields(10))
                     End If
                     ' A date typed into Datebx2 overrides the per-record date in field 11 for
                     ' every entry.
                     If Datebx2.Text = "" Then
-                        datal1 = datal1 + sparkleft(11)
+                        datal1 = datal1 + fields(11)
                     Else
                         datal1 = datal1 + Datebx2.Text
                     End If
                     ' Each optional attribute first closes the previous attribute's quote and is
                     ' added only when its field is non-empty. A full line looks like <Desert
                     ' file="desert.abc" date="d" image="i" numShips="n" freeCPs="c" hero="h"/>.
-                    If sparkleft(12) <> "" Then
-                        datal1 = datal1 & """ image=""" & sparkleft(12)
+                    If fields(12) <> "" Then
+                        datal1 = datal1 & """ image=""" & fields(12)
                     End If
-                    If sparkleft(13) <> "" Then
-                        datal1 = datal1 & """ numShips=""" & sparkleft(13)
+                    If fields(13) <> "" Then
+                        datal1 = datal1 & """ numShips=""" & fields(13)
                     End If
-                    If sparkleft(14) <> "" Then
-                        datal1 = datal1 & """ freeCPs=""" & sparkleft(14)
+                    If fields(14) <> "" Then
+                        datal1 = datal1 & """ freeCPs=""" & fields(14)
                     End If
-                    If sparkleft(7) <> "" Then
-                        datal1 = datal1 & """ hero=""" & sparkleft(7)
+                    If fields(7) <> "" Then
+                        datal1 = datal1 & """ hero=""" & fields(7)
                     End If
                     datal1 = datal1 & """/>" & vbCrLf
                     ' Each entry reopens the file in append mode, so the lines stay in database
                     ' order.
-                    My.Computer.FileSystem.WriteAllText((XMLBox.Text + XMLFilen.Text), datal1, True, Utf8)
+                    My.Computer.FileSystem.WriteAllText(XMLBox.Text + XMLFilen.Text, datal1, True, ascii)
 
                 End If
             Next
             ' The closing tag is appended last. If no record matched, the file holds only the
             ' opening and closing tags.
-            My.Computer.FileSystem.WriteAllText((XMLBox.Text + XMLFilen.Text), sparkles1, True, Utf8)
+            My.Computer.FileSystem.WriteAllText(XMLBox.Text + XMLFilen.Text, closetag, True, ascii)
         End If
     End Sub
 End Class

@@ -110,32 +110,28 @@ Partial Public Class MDbase
     Function mupdate1(ByVal dbf As String) As String 'Returns all entrys in the db file that have the value selected in the multilist
         Dim Entriesm As String = "none"
         Dim filem As String
-        Dim dboffset As Integer
-        Dim inputmline As Integer ' used to keep track of imported lines
         If File.Exists(dbf) Then
-            Dim Aentr() As String
+            Dim fields() As String
             ' The parser reads delimited fields, so quoted fields may contain commas and doubled
             ' quotes.
-            Dim Aphxx As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(dbf)
-            Aphxx.TextFieldType = FieldType.Delimited
-            Aphxx.Delimiters = New String() {","}
-            While Not Aphxx.EndOfData
+            Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(dbf)
+            parser.TextFieldType = FieldType.Delimited
+            parser.Delimiters = New String() {","}
+            While Not parser.EndOfData
                 Try
-                    Aentr = Aphxx.ReadFields
-                    If Aentr(0) = MLBox1.SelectedItem Then
+                    fields = parser.ReadFields
+                    If fields(0) = MLBox1.SelectedItem Then
                         If Entriesm = "none" Then
-                            Entriesm = String.Join("`", Aentr)
+                            Entriesm = String.Join("`", fields)
                         Else
-                            Entriesm = Entriesm & ";" & String.Join("`", Aentr)
+                            Entriesm = Entriesm & ";" & String.Join("`", fields)
                         End If
                     End If
-                    inputmline = 0
-                    dboffset = dboffset + 1
                 Catch ex As MalformedLineException
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
-            Aphxx.Close()
+            parser.Close()
             filem = Entriesm
         Else
             MsgBox("Selected Csv file doesn't exist or no change was made to it.")
@@ -152,32 +148,28 @@ Partial Public Class MDbase
     Function meupdate1(ByVal dbf As String) As String
         Dim filem As String
         Dim Entriesm As String = "none"
-        Dim dboffset As Integer
-        Dim inputmline As Integer ' used to keep track of imported lines
         If File.Exists(dbf) Then
-            Dim Aentr() As String
-            Dim Aphxx As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(dbf)
-            Aphxx.TextFieldType = FieldType.Delimited
-            Aphxx.Delimiters = New String() {","}
-            While Not Aphxx.EndOfData
+            Dim fields() As String
+            Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(dbf)
+            parser.TextFieldType = FieldType.Delimited
+            parser.Delimiters = New String() {","}
+            While Not parser.EndOfData
                 Try
-                    Aentr = Aphxx.ReadFields
-                    If Aentr.Length >= 11 Then
-                        If Aentr(10).ToLower = lstfiles.SelectedItem Then
+                    fields = parser.ReadFields
+                    If fields.Length >= 11 Then
+                        If fields(10).ToLower = lstfiles.SelectedItem Then
                             If Entriesm = "none" Then
-                                Entriesm = String.Join("`", Aentr)
+                                Entriesm = String.Join("`", fields)
                             Else
-                                Entriesm = Entriesm & ";" & String.Join("`", Aentr)
+                                Entriesm = Entriesm & ";" & String.Join("`", fields)
                             End If
                         End If
                     End If
-                    inputmline = 0 ' successful import
-                    dboffset = dboffset + 1
                 Catch ex As MalformedLineException
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
-            Aphxx.Close()
+            parser.Close()
             filem = Entriesm
         Else
             filem = "0"
@@ -276,7 +268,7 @@ Partial Public Class MDbase
     ''' exists. It also keeps CboxDirG on the same index, then resets the subfolder filter and
     ''' rebuilds the file list.
     ''' </summary>
-    Private Sub Cboxdir_SelectedIndedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cboxdir.SelectedIndexChanged
+    Private Sub Cboxdir_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cboxdir.SelectedIndexChanged
         legloc = Cboxdir.Text
         If Not File.Exists(Cboxdir.Text & "Legacy1.exe") Then
             levcb.Checked = False
@@ -311,7 +303,7 @@ Partial Public Class MDbase
     Private Sub SavBtn_Click(sender As Object, e As EventArgs) Handles SavBtn.Click
         ' A save needs a display name, a map type and a filename.
         If EMName.Text <> "" And EMType.Text <> "" And EFilename.Text <> "" Then
-            Dim backslh, backslhrp As String
+            Dim quote, twoquotes As String
             Dim entrmp As Integer
             Dim entrmp1 As String
             ' The field order here sets the CSV column order that other methods rely on: field 0
@@ -320,16 +312,16 @@ Partial Public Class MDbase
                 ENebulas.Text, ELag.Text, EMHero.Text, EAuthor.Text, EDesc.Text, EFilename.Text, EMDate.Text,
             EMImage.Text, EMNShips.Text, EMCps.Text, EMType.Text, EMRace.Text}
             MsgBox(temparref(temparref.Length - 1))
-            backslh = ControlChars.Quote
-            backslhrp = ControlChars.Quote & ControlChars.Quote
+            quote = ControlChars.Quote
+            twoquotes = ControlChars.Quote & ControlChars.Quote
             ' CSV escaping doubles every quote and wraps in quotes the fields that contain a comma
             ' or a quote. `Big, "Red"` becomes `"Big, ""Red"""`, and `5"x` becomes `"5""x"`.
             Do Until temparref.GetUpperBound(0) + 1 = entrmp
-                If temparref(entrmp).Contains(backslh) = True Then
-                    temparref(entrmp) = temparref(entrmp).Replace(backslh, backslhrp)
+                If temparref(entrmp).Contains(quote) = True Then
+                    temparref(entrmp) = temparref(entrmp).Replace(quote, twoquotes)
                 End If
-                If temparref(entrmp).Contains(",") = True Or temparref(entrmp).Contains(backslh) = True Then
-                    temparref(entrmp) = backslh + temparref(entrmp) + backslh
+                If temparref(entrmp).Contains(",") = True Or temparref(entrmp).Contains(quote) = True Then
+                    temparref(entrmp) = quote + temparref(entrmp) + quote
                 End If
                 entrmp = entrmp + 1
             Loop
@@ -362,7 +354,7 @@ Partial Public Class MDbase
         Dim dbfl As String = My.Computer.FileSystem.ReadAllText(dbfilen)
         Dim entrmp As Integer
         Dim fileline() As String
-        Dim entrmp1, temp1, backslh, backslhrp As String
+        Dim entrmp1, temp1, quote, twoquotes As String
         If MapTabs.SelectedTab.Equals(ExistingTab) Then
             fileline = mupdate1(dbfilen).Split(";")
         Else
@@ -370,16 +362,16 @@ Partial Public Class MDbase
         End If
         Dim entr As String = fileline(entrc.Text - 1)
         Dim aentr() As String = entr.Split("`")
-        backslh = ControlChars.Quote
-        backslhrp = ControlChars.Quote & ControlChars.Quote
+        quote = ControlChars.Quote
+        twoquotes = ControlChars.Quote & ControlChars.Quote
         ' The escaping must match SavBtn's exactly, or the rebuilt text won't equal the stored
         ' line. Only lines written in that same style can be found.
         Do Until aentr.GetUpperBound(0) + 1 = entrmp
-            If aentr(entrmp).Contains(backslh) = True Then
-                aentr(entrmp) = aentr(entrmp).Replace(backslh, backslhrp)
+            If aentr(entrmp).Contains(quote) = True Then
+                aentr(entrmp) = aentr(entrmp).Replace(quote, twoquotes)
             End If
-            If aentr(entrmp).Contains(",") = True Or aentr(entrmp).Contains(backslh) = True Then
-                aentr(entrmp) = backslh + aentr(entrmp) + backslh
+            If aentr(entrmp).Contains(",") = True Or aentr(entrmp).Contains(quote) = True Then
+                aentr(entrmp) = quote + aentr(entrmp) + quote
             End If
             entrmp = entrmp + 1
         Loop
@@ -426,34 +418,31 @@ Partial Public Class MDbase
         End If
         Dim tryit = mentryspl(entrc.Text - 1)
         Dim trys() As String = tryit.Split("`")
-        Dim dboffset, inputmline As Integer
         If IO.File.Exists(dbf) Then
-            Dim Aentr() As String
+            Dim fields() As String
             Dim rawln As String
-            Dim Aphxx As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(dbf)
-            Aphxx.TextFieldType = FieldType.Delimited
-            Aphxx.Delimiters = New String() {","}
-            While Not Aphxx.EndOfData
+            Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(dbf)
+            parser.TextFieldType = FieldType.Delimited
+            parser.Delimiters = New String() {","}
+            While Not parser.EndOfData
                 Try
-                    rawln = Aphxx.PeekChars(Integer.MaxValue)
-                    Aentr = Aphxx.ReadFields
-                    If Aentr.Length >= 16 And trys.Length >= 16 Then
-                        If Aentr(0) = trys(0) And Aentr(1) = trys(1) And Aentr(2) = trys(2) And Aentr(3) = trys(3) _
-                            And Aentr(4) = trys(4) And Aentr(5) = trys(5) And Aentr(6) = trys(6) _
-                            And Aentr(7) = trys(7) And Aentr(8) = trys(8) And Aentr(9) = trys(9) _
-                            And Aentr(10) = trys(10) And Aentr(11) = trys(11) And Aentr(12) = trys(12) _
-                            And Aentr(13) = trys(13) And Aentr(14) = trys(14) And Aentr(15) = trys(15) Then
-                            filem = String.Join(",", Aentr)
+                    rawln = parser.PeekChars(Integer.MaxValue)
+                    fields = parser.ReadFields
+                    If fields.Length >= 16 And trys.Length >= 16 Then
+                        If fields(0) = trys(0) And fields(1) = trys(1) And fields(2) = trys(2) And fields(3) = trys(3) _
+                            And fields(4) = trys(4) And fields(5) = trys(5) And fields(6) = trys(6) _
+                            And fields(7) = trys(7) And fields(8) = trys(8) And fields(9) = trys(9) _
+                            And fields(10) = trys(10) And fields(11) = trys(11) And fields(12) = trys(12) _
+                            And fields(13) = trys(13) And fields(14) = trys(14) And fields(15) = trys(15) Then
+                            filem = String.Join(",", fields)
                             If Not filem.Contains(vbLf) Then filem = rawln
                         End If
                     End If
-                    inputmline = 0 ' successful import
-                    dboffset = dboffset + 1
                 Catch ex As MalformedLineException
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
-            Aphxx.Close()
+            parser.Close()
         End If
         If filem <> "blank" Then
             Dim dbfl As String = My.Computer.FileSystem.ReadAllText(dbf)
@@ -508,7 +497,7 @@ Partial Public Class MDbase
                 CboxDirG.Items.Clear()
                 Cboxdir.Items.AddRange(lm.Split(";"))
                 CboxDirG.Items.AddRange(lm.Split(";"))
-                ' Selecting the newly added install fires Cboxdir_SelectedIndedChanged, which
+                ' Selecting the newly added install fires Cboxdir_SelectedIndexChanged, which
                 ' rebuilds the file list for it.
                 Cboxdir.SelectedIndex = Cboxdir.Items.Count - 1
             Else

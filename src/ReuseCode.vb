@@ -40,37 +40,33 @@ Module ReuseCode
     ''' selected in MLBox1, reading the catalog from the folder selected in AvailableInstalls.
     ''' </summary>
     Public Sub mupdate()
-        Dim lineedit1 As Integer
         If File.Exists(MainForm.AvailableInstalls.SelectedItem & "\Readmes\UUMaps.csv") Then
-            Dim mloc As Integer
-            Dim config3 As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(MainForm.AvailableInstalls.SelectedItem & "\Readmes\UUMaps.csv")
-            Dim currentRow3 As String()
-            config3.TextFieldType = FieldType.Delimited
-            config3.Delimiters = New String() {","}
-            While Not config3.EndOfData
+            Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(MainForm.AvailableInstalls.SelectedItem & "\Readmes\UUMaps.csv")
+            Dim fields As String()
+            parser.TextFieldType = FieldType.Delimited
+            parser.Delimiters = New String() {","}
+            While Not parser.EndOfData
                 Try
-                    currentRow3 = config3.ReadFields()
+                    fields = parser.ReadFields()
                     ' An upper bound above 14 means at least 16 fields, which column 15 needs;
                     ' shorter rows are ignored.
-                    If currentRow3.GetUpperBound(0) > 14 Then
+                    If fields.GetUpperBound(0) > 14 Then
                         ' Every matching row overwrites the fields, so with duplicate names the
                         ' last one in the file wins.
-                        If currentRow3(0) = Help.MLBox1.SelectedItem Then
-                            Help.mname.Text = currentRow3(0)
-                            Help.msize.Text = currentRow3(1)
-                            Help.mplay.Text = currentRow3(2)
-                            Help.maship.Text = currentRow3(3)
-                            Help.masta.Text = currentRow3(4)
-                            Help.mneb.Text = currentRow3(5)
-                            Help.mlag.Text = currentRow3(6)
-                            Help.mtype.Text = currentRow3(15)
-                            Help.mauth.Text = currentRow3(8)
-                            Help.EMDate.Text = currentRow3(11)
-                            Help.MDesc.Text = currentRow3(9)
-                            Help.EMNShips.Text = currentRow3(13)
+                        If fields(0) = Help.MLBox1.SelectedItem Then
+                            Help.mname.Text = fields(0)
+                            Help.msize.Text = fields(1)
+                            Help.mplay.Text = fields(2)
+                            Help.maship.Text = fields(3)
+                            Help.masta.Text = fields(4)
+                            Help.mneb.Text = fields(5)
+                            Help.mlag.Text = fields(6)
+                            Help.mtype.Text = fields(15)
+                            Help.mauth.Text = fields(8)
+                            Help.EMDate.Text = fields(11)
+                            Help.MDesc.Text = fields(9)
+                            Help.EMNShips.Text = fields(13)
                         End If
-                        mloc = 0
-                        lineedit1 = lineedit1 + 1
                     End If
 
                 Catch ex As MalformedLineException
@@ -78,7 +74,7 @@ Module ReuseCode
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
-            config3.Close()
+            parser.Close()
         End If
     End Sub
 
@@ -88,19 +84,19 @@ Module ReuseCode
     ''' </summary>
     Public Sub mlst(ByVal mfil() As String)
         If File.Exists(MainForm.AvailableInstalls.SelectedItem & "\Readmes\UUMaps.csv") Then
-            Dim config3 As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(MainForm.AvailableInstalls.SelectedItem & "\Readmes\UUMaps.csv")
-            Dim currentRow3 As String()
-            config3.TextFieldType = FieldType.Delimited
-            config3.Delimiters = New String() {","}
-            While Not config3.EndOfData
+            Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(MainForm.AvailableInstalls.SelectedItem & "\Readmes\UUMaps.csv")
+            Dim fields As String()
+            parser.TextFieldType = FieldType.Delimited
+            parser.Delimiters = New String() {","}
+            While Not parser.EndOfData
                 Try
-                    currentRow3 = config3.ReadFields()
-                    If currentRow3.GetUpperBound(0) > 14 Then
+                    fields = parser.ReadFields()
+                    If fields.GetUpperBound(0) > 14 Then
                         ' A row is added once per matching filter entry, so an mfil of
                         ' {"Conquest","Conquest"} lists each Conquest map twice.
                         For Each maplst As String In mfil
-                            If currentRow3(15) = maplst Then
-                                Help.MLBox1.Items.Add(currentRow3(0))
+                            If fields(15) = maplst Then
+                                Help.MLBox1.Items.Add(fields(0))
 
                             End If
                         Next
@@ -109,7 +105,7 @@ Module ReuseCode
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
-            config3.Close()
+            parser.Close()
         End If
     End Sub
 
@@ -151,45 +147,40 @@ Module ReuseCode
     ''' mapdata when no row matches; if several rows match, the last one is used.
     ''' </summary>
     Public Sub mline(ByVal mapdata As String, ByVal fltr As String, ByVal pth As String)
-        Dim data3 As String = "blank"
+        Dim rowtext As String = "blank"
         If File.Exists(pth & "\Readmes\UUMaps.csv") Then
-            Dim config3 As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(pth & "\Readmes\UUMaps.csv")
-            Dim currentRow3 As String()
+            Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(pth & "\Readmes\UUMaps.csv")
+            Dim fields As String()
             Dim rawln As String
-            config3.TextFieldType = FieldType.Delimited
-            config3.Delimiters = New String() {","}
-            Dim lineedit1 As Integer
-            Dim mloc As Integer
-            While Not config3.EndOfData
+            parser.TextFieldType = FieldType.Delimited
+            parser.Delimiters = New String() {","}
+            While Not parser.EndOfData
                 Try
-                    rawln = config3.PeekChars(Integer.MaxValue)
-                    currentRow3 = config3.ReadFields()
-                    If currentRow3.Length >= 11 Then
-                        If currentRow3(10) = fltr Then
+                    rawln = parser.PeekChars(Integer.MaxValue)
+                    fields = parser.ReadFields()
+                    If fields.Length >= 11 Then
+                        If fields(10) = fltr Then
                             ' The line's text as the file holds it, quotes and spaces kept, is
                             ' what the Replace below looks for; a row whose fields hold line
                             ' breaks spans several lines, and its fields are rejoined with commas.
-                            data3 = String.Join(",", currentRow3)
-                            If Not data3.Contains(vbLf) Then data3 = rawln
+                            rowtext = String.Join(",", fields)
+                            If Not rowtext.Contains(vbLf) Then rowtext = rawln
                         End If
                     End If
-
-                    mloc = 0
-                    lineedit1 = lineedit1 + 1
 
                 Catch ex As MalformedLineException
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
                 End Try
             End While
-            config3.Close()
+            parser.Close()
         End If
-        If Not data3 = "blank" Then
-            Dim Reader As String
-            Reader = My.Computer.FileSystem.ReadAllText(pth & "Readmes\UUMaps.csv")
+        If Not rowtext = "blank" Then
+            Dim csvtext As String
+            csvtext = My.Computer.FileSystem.ReadAllText(pth & "Readmes\UUMaps.csv")
             ' Replace changes every occurrence of that text in the file, not just one row.
-            Dim origdata As String = Reader.Replace(data3, mapdata)
-            MsgBox("Updating Record" & vbCrLf & "FROM:" & data3 & vbCrLf & vbCrLf & "TO:" & mapdata)
-            My.Computer.FileSystem.WriteAllText(pth & "Readmes\UUMaps.csv", origdata, False)
+            Dim newtext As String = csvtext.Replace(rowtext, mapdata)
+            MsgBox("Updating Record" & vbCrLf & "FROM:" & rowtext & vbCrLf & vbCrLf & "TO:" & mapdata)
+            My.Computer.FileSystem.WriteAllText(pth & "Readmes\UUMaps.csv", newtext, False)
         Else
             MsgBox("Adding as New Record")
             ' With append set to True, mapdata and a line break go after the existing contents.

@@ -10,11 +10,11 @@ Public NotInheritable Class SplashScreen1
         If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Name", "") <> "Syterex's UUTools 3.01x" Or Environment.CommandLine.Contains("/reset") Then
             Regpop()
         End If
-        Dim temp6 As String() = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Racen6", "").Split(","c)
-        Dim tempo6 As String() = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Raceo6", "").Split(","c)
+        Dim races As String() = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Racen6", "").Split(","c)
+        Dim odfs As String() = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PelvoTor", "Raceo6", "").Split(","c)
         ' Splitting an empty value yields one element, so a missing race list fails the length
         ' test.
-        If temp6.Length < 4 Or tempo6.Length < 4 Or temp6.Length <> tempo6.Length Then
+        If races.Length < 4 Or odfs.Length < 4 Or races.Length <> odfs.Length Then
             Regpop()
         End If
     End Sub
